@@ -1,0 +1,242 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports System.Net
+Imports System.Threading
+Imports System.ServiceProcess
+
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtVT As TextBox
+    Friend WithEvents TxtSif As TextBox
+    Friend WithEvents TxtKul As TextBox
+    Friend WithEvents TxtSunucu As TextBox
+    Friend WithEvents TxtWsPass As TextBox
+    Friend WithEvents TxtWsUser As TextBox
+    Friend WithEvents TxtWsUrl As TextBox
+    Friend WithEvents LbDurum As Label
+    Friend WithEvents btSrvIslem As Button
+    Friend WithEvents BtServisiKaldir As Button
+    Friend WithEvents NduSaat As NumericUpDown
+    Friend WithEvents TxtLsKey As TextBox
+    Friend WithEvents LbLstRun As Label
+    Friend WithEvents LbNxtRun As Label
+    Friend WithEvents BtGuncelle As Button
+    Friend WithEvents LbVerisyon As Label
+    Friend WithEvents LbPV As Label
+    Friend WithEvents CbAlternatif As CheckBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents DgvH As DataGridView
+    Friend WithEvents BtHKaydet As Button
+    Friend WithEvents DtHariclerBindingSource As BindingSource
+    Friend WithEvents VKNTCKNODataGridViewTextBoxColumn As DataGridViewTextBoxColumn
+
+    Dim t As Thread
+
+    Dim dtFL As dsEB.dtFirmaLstDataTable
+    Dim KurmaYetki As Boolean
+
+    Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim verisyon As DateTime
+        Try
+            ' If this fails, verisyon keeps its default value, and that is what the title shows.
+            verisyon = System.IO.File.GetLastWriteTime(System.Reflection.Assembly.GetExecutingAssembly().Location)
+        Catch ex As Exception
+        End Try
+
+        Dim IsNetwork As Boolean = My.Application.IsNetworkDeployed
+        If IsNetwork = True Then
+            ' CurrentDeployment is only available when network deployed, hence the check above.
+            Me.Text = Me.Text & " - Sürüm : " & System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.ToString() & " Oluşturma : " + verisyon.ToString("dd/MM/yyyy")
+        Else
+            Me.Text = Me.Text & " Oluşturma : " & verisyon.ToString("dd/MM/yyyy")
+        End If
+
+
+        Try
+            Dim w As New WebClient()
+            Dim s As String = ""
+            s = w.DownloadString("http://updates.example/ok/version.txt")
+            ' Any text that differs from LbPV shows the update button; this is not an ordering
+            ' comparison. A download failure leaves it hidden.
+            If LbPV.Text <> s Then
+#If Debug Then
+                Me.Text = Me.Text & " " & "Versiyon:" & s
+#End If
+                LbVerisyon.Text = "Versiyon:" & s
+                LbVerisyon.Visible = True
+
+                BtGuncelle.Visible = True
+            End If
+        Catch ex As Exception
+
+        End Try
+
+        Dim bExe = My.User.Name.Contains("DebugS")
+
+
+
+        Ayar.OkuT(Pkey, TxtLsKey)
+        Ayar.OkuT(Psunucu, TxtSunucu)
+        Ayar.OkuT(Pvt, TxtKul)
+        TxtSif.Text = myclass1.DeCrypting(Ayar.Oku(Pp))
+        Ayar.OkuT(PSvt, TxtVT)
+
+        Ayar.OkuT(Pdis, TxtWsUrl)
+        If TxtWsUrl.Text = "" Then TxtWsUrl.Text = "http://updates.example/ok/eb.asmx"
+        Ayar.OkuT(PwsUser, TxtWsUser)
+        TxtWsPass.Text = myclass1.DeCrypting(Ayar.Oku(PwsPass))
+
+
+        If Ayar.Oku(Psure) = "" Then
+            ' Six is used when nothing is stored; Val gives 0 for text that does not start with a
+            ' number.
+            NduSaat.Value = 6
+        Else
+            NduSaat.Value = Val(Ayar.Oku(Psure))
+        End If
+
+        If Ayar.Oku(PenAz) = "Evet" Then
+            CbAlternatif.Checked = True
+        End If
+
+        If TxtLsKey.Text = "KVKIadesk" Then
+
+            Try
+                ' A missing file does not throw here; it gives a 1601 date, which also counts as
+                ' more than 30 days.
+                Dim creation = IO.File.GetCreationTime(Pcreate)
+                ' DateDiff with Day counts calendar-day boundaries crossed, so a file created on
+                ' day 1 gives 31 on day 32, the first day this branch runs.
+                If (DateDiff(DateInterval.Day, creation, Now, Microsoft.VisualBasic.FirstDayOfWeek.Sunday, Microsoft.VisualBasic.FirstWeekOfYear.Jan1) > 30) Then 'Sure Dolmus
+                    Dim s As MsgBoxResult
+                    s = MsgBox("Kurulum 30 gün sonra tamamlanacak ve İzdeşlik Ayarlarına Değiştirilecektir" & vbCrLf & "Bu Yapılmamışsa Yapınız", MsgBoxStyle.OkOnly)
+                    AyaraDon = True
+                End If
+            Catch ex As Exception
+                ' A creation time that cannot be read is treated the same as an expired one.
+                AyaraDon = True
+            End Try
+        End If
+        WinSrvDurum()
+
+    End Sub
+
+    Private Sub FrmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
+        Try
+            ' Only rows with EN_AZ = 1 are stored, as "NR,DBNAME;" pairs, for example "3,A;7,B;".
+            ' With none selected, an empty string is written over the previous list.
+            Dim fL() As dsEB.dtFirmaLstRow = dtFL.Select(CStr("EN_AZ = 1"))
+            Dim s As String = ""
+            For I As Integer = 0 To fL.Length - 1
+                s = s + fL(I).NR.ToString + "," + fL(I).DBNAME.ToString + ";"
+            Next
+            Ayar.Yaz(Pfr, s)
+        Catch ex As Exception
+
+        End Try
+
+
+        Try
+            ' Any failure here is swallowed, including when t was never assigned.
+            t.Abort()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Sub WinSrvDurum()
+        ' These defaults stay on screen when an early exit or the catch below skips the status
+        ' checks.
+        LbDurum.Text = "Güncelleniyor..."
+        LbDurum.ForeColor = Color.DarkCyan
+
+        btSrvIslem.Text = "Başlat"
+        btSrvIslem.Enabled = True
+        BtServisiKaldir.Visible = False
+
+        LbLstRun.Text = "Son Gönderim : " & Ayar.Oku(PBaslama)
+        LbNxtRun.Text = "Gönderim Saati : " & Ayar.Oku(Psaat)
+        Try
+            ' Service start and remove stay disabled when c holds a double backslash or names a
+            ' network drive.
+            If c.Contains("\\") Then
+                btSrvIslem.Enabled = False
+                BtServisiKaldir.Enabled = False
+                KurmaYetki = False
+                Exit Sub
+            ElseIf c.Contains(":\") Then
+                ' The first three characters, such as "D:\", match the format of DriveInfo.Name.
+                Dim drv As String = Mid(c, 1, 3)
+                Dim allDrives() As DriveInfo = DriveInfo.GetDrives()
+                For Each Dri In allDrives
+                    If Dri.Name = drv Then
+                        If (Dri.DriveType = DriveType.Network) Then
+                            btSrvIslem.Enabled = False
+                            BtServisiKaldir.Enabled = False
+                            KurmaYetki = False
+                            Exit Sub
+                        End If
+                    End If
+                Next
+                'Ag paylaşımı yoksa bak bakalım
+
+            End If
+            ' Reached only when no network drive matched.
+            KurmaYetki = True
+            btSrvIslem.Enabled = True
+            BtServisiKaldir.Enabled = True
+            Dim i As New ProjectInstaller
+            ' Status is read fresh for each comparison below.
+            Dim sController As New ServiceController(i.ServiceInstaller1.ServiceName)
+            If sController.Status = ServiceProcess.ServiceControllerStatus.Running Then
+                LbDurum.Text = "Çalışıyor"
+                LbDurum.ForeColor = Color.Green
+                btSrvIslem.Text = "Durdur"
+                btSrvIslem.Enabled = True
+                BtServisiKaldir.Visible = False
+            ElseIf sController.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
+                LbDurum.Text = "Durdu"
+                LbDurum.ForeColor = Color.Red
+                btSrvIslem.Text = "Başlat"
+                btSrvIslem.Enabled = True
+                BtServisiKaldir.Visible = True
+            ElseIf sController.Status = ServiceProcess.ServiceControllerStatus.ContinuePending Then
+                LbDurum.Text = "Bekliyor"
+                LbDurum.ForeColor = Color.Blue
+                btSrvIslem.Text = "Lütfen Bekleyin"
+                btSrvIslem.Enabled = False
+                BtServisiKaldir.Visible = False
+            ElseIf sController.Status = ServiceProcess.ServiceControllerStatus.Paused Then
+                LbDurum.Text = "Ara Verildi"
+                LbDurum.ForeColor = Color.Gray
+                btSrvIslem.Text = "Başlat"
+                btSrvIslem.Enabled = True
+                BtServisiKaldir.Visible = True
+            ElseIf sController.Status = ServiceProcess.ServiceControllerStatus.PausePending Then
+                LbDurum.Text = "Durduruluyor"
+                LbDurum.ForeColor = Color.Gold
+                btSrvIslem.Text = "Lütfen Bekleyin"
+                btSrvIslem.Enabled = False
+                BtServisiKaldir.Visible = False
+            ElseIf sController.Status = ServiceProcess.ServiceControllerStatus.StartPending Then
+                LbDurum.Text = "Başlatılıyor"
+                LbDurum.ForeColor = Color.Aqua
+                btSrvIslem.Text = "Lütfen Bekleyin"
+                btSrvIslem.Enabled = False
+                BtServisiKaldir.Visible = False
+            ElseIf sController.Status = ServiceProcess.ServiceControllerStatus.StopPending Then
+                LbDurum.Text = "Durduruluyor"
+                LbDurum.ForeColor = Color.Orange
+                btSrvIslem.Text = "Lütfen Bekleyin"
+                btSrvIslem.Enabled = False
+                BtServisiKaldir.Visible = False
+            End If
+
+        Catch ex As Exception
+            'Hata Aldıysak zaten kurulu değildir.
+        End Try
+
+    End Sub
+
+
+End Class
