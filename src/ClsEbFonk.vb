@@ -15,9 +15,9 @@ Public Class ClsEbFonk
     ''' </summary>
     Public Shared Sub HataLog(ByVal StrMsg As String)
         Try
-            ' TempDosyaAdi is joined to the file name without a separator, so it must already end
+            ' UygulamaYolu is joined to the file name without a separator, so it must already end
             ' with one. For example, "C:\Temp\" gives "C:\Temp\yenileme.log".
-            Dim LogFile As String = TempDosyaAdi & "yenileme.log"
+            Dim LogFile As String = UygulamaYolu & "yenileme.log"
             Dim objwriter As System.IO.StreamWriter
             If (Not System.IO.File.Exists(LogFile)) Then
                 objwriter = System.IO.File.CreateText(LogFile)
@@ -46,22 +46,22 @@ Public Class ClsEbFonk
         Try
             ' KaynakOK is False when the working folder is on a network path. That blocks the
             ' TarihOnceki stamp and sends later file reads to OrjYedirizini instead of
-            ' TempDosyaAdi.
+            ' UygulamaYolu.
             Dim KaynakOK As Boolean = True
-            Dim OrjYedirizini As String = Ayarlar.Oku("HedefDizin")
+            Dim OrjYedirizini As String = Ayar.Oku("HedefDizin")
             ' Any failure while probing drives is ignored, and KaynakOK keeps whatever value it
             ' had reached.
             Try
                 ' VB does not escape backslashes, so this matches a literal double backslash, as
                 ' at the start of a UNC path.
-                If (TempDosyaAdi.Contains("\\")) Then
+                If (UygulamaYolu.Contains("\\")) Then
                     KaynakOK = False
                 Else
-                    If (TempDosyaAdi.Contains(":\")) Then
+                    If (UygulamaYolu.Contains(":\")) Then
                         ' The first three characters, such as "D:\", match the format of
                         ' DriveInfo.Name. The comparison is case-sensitive, so "d:\" will not
                         ' match "D:\".
-                        Dim Str1 As String = Mid(TempDosyaAdi, 1, 3)
+                        Dim Str1 As String = Mid(UygulamaYolu, 1, 3)
                         Dim drives As IO.DriveInfo() = System.IO.DriveInfo.GetDrives()
                         For Each dr As IO.DriveInfo In drives
                             If (dr.Name = Str1) Then
@@ -81,26 +81,26 @@ Public Class ClsEbFonk
                 ' The stored date is the current time shifted by OrjSaatFarki hours. For example,
                 ' at 22:00 with "3" it records the next day. Val of an empty or non-numeric
                 ' setting gives 0, which means no shift.
-                Ayarlar.Yaz("TarihOnceki", Now.AddHours(Val(Ayarlar.Oku("OrjSaatFarki"))).ToString("dd.MM.yyyy"))
+                Ayar.Yaz("TarihOnceki", Now.AddHours(Val(Ayar.Oku("OrjSaatFarki"))).ToString("dd.MM.yyyy"))
             End If
-            ' Test mode stops the run once DenemeDosyasi is more than 30 days old.
-            If (Ayarlar.Oku("Test") = "Evet") Then
+            ' Test mode stops the run once DosyaYolu is more than 30 days old.
+            If (Ayar.Oku("Test") = "Evet") Then
                 Try
                     ' If the file does not exist, GetCreationTime returns a date in 1601 instead
                     ' of throwing, so a missing file also counts as expired.
-                    Dim OlusmaTarihi As DateTime = System.IO.File.GetCreationTime(DenemeDosyasi)
+                    Dim OlusmaTarihi As DateTime = System.IO.File.GetCreationTime(DosyaYolu)
                     If DateDiff(DateInterval.Day, OlusmaTarihi, Now) > 30 Then
                         ' An empty message writes only the timestamp and the separator line.
                         HataLog("")
-                        ' SureDoldu is shared state. Nothing in this method sets it back to False,
+                        ' Kilitli is shared state. Nothing in this method sets it back to False,
                         ' so later calls return here too.
-                        SureDoldu = True
+                        Kilitli = True
                     End If
                 Catch ex As Exception
                     ' Any error while reading the creation time is treated as expired.
-                    SureDoldu = True
+                    Kilitli = True
                 End Try
-                If SureDoldu Then
+                If Kilitli Then
                     Return
                 End If
             End If
@@ -108,20 +108,20 @@ Public Class ClsEbFonk
             ' Assigning Tls12 replaces the protocol set; it does not add to it.
             Net.ServicePointManager.Expect100Continue = False
             Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
-            clsEb.GIBEFATBak()
+            GIBEFATBak()
 
-            If (Ayarlar.Oku("1008") = "Evet") Then
+            If (Ayar.Oku("1008") = "Evet") Then
 
 
                 ' Licence-service branch. It fetches the list as an XML string and loads it into
                 ' the typed dtGIBEFAT table.
-                Dim wsLisansClient As New wsLisans.LisansKontrolClient(wsUrl, wsUserName)
+                Dim wsLisansClient As New wsLisans.LisansKontrolClient(SabitMetin1, SabitMetin2)
                 Dim ds As New dsEB.dtGIBEFATDataTable
                 Dim InputXML As New StringBuilder("")
                 InputXML.Append(wsLisansClient.E_Get_GIB_EFAT_Str("GIB_EFAT"))
                 ' The load below expects GIB_EFAT.xml to exist in OrjYedirizini after this call,
                 ' so OrjYedirizini must end with a path separator.
-                clsEb.XMLOku2(InputXML, OrjYedirizini)
+                XMLOku2(InputXML, OrjYedirizini)
                 Dim xdoc As New XmlDocument
                 ' With no resolver, no external entity or DTD is fetched while the document loads.
                 xdoc.XmlResolver = Nothing
@@ -146,7 +146,7 @@ Public Class ClsEbFonk
                     Dim CmdRegistry As New SqlCommand
                     ' The parts are joined with ";" only, so each stored value must already be a
                     ' complete "key=value" pair.
-                    SqlConn.ConnectionString = "" & EbServerIPAdress & "" & LokalServer & ";" & LokalDatabase1 & ";" & LokalUser & ";" & LokalPass & ";"
+                    SqlConn.ConnectionString = "" & EbServerIPAdress & "" & Deger1 & ";" & Deger2 & ";" & Deger3 & ";" & Deger4 & ";"
 
                     SqlConn.Open()
 
@@ -159,7 +159,7 @@ Public Class ClsEbFonk
                     SqlStr.Clear()
                     ' Rows for this company id (EbFid) are removed before the reload.
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & LokalServer & "")
+                    SqlStr.AppendLine("" & Deger1 & "")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
@@ -171,7 +171,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & LokalServer & "")
+                    SqlStr.AppendLine("" & Deger1 & "")
                     ' GIB_EFAT is emptied and refilled from GIB_EFAT_TEMP in the same batch. These
                     ' statements run without a transaction, so if a later statement fails, the
                     ' earlier ones stay committed.
@@ -232,14 +232,14 @@ Public Class ClsEbFonk
                     ' AktifKullanicilar holds entries of the form "count,alias;". Each entry needs
                     ' a comma; otherwise AlSC(1) throws and the whole run stops in the outer
                     ' handler.
-                    If (Ayarlar.Oku("AktifKullanicilar") <> "") Then
+                    If (Ayar.Oku("AktifKullanicilar") <> "") Then
                         Dim GB_aliaslar As String()
                         Dim SC_alias As String
                         Dim SC_Sayisi As String
                         Dim AktifEFtRes As Boolean
                         Dim GIBDurum As Boolean = False
                         Dim GIBIDurum As Boolean = False
-                        GB_aliaslar = Ayarlar.Oku("AktifKullanicilar").Split(";")
+                        GB_aliaslar = Ayar.Oku("AktifKullanicilar").Split(";")
                         ' The loop stops at Length - 2 because a trailing ";" leaves an empty last
                         ' element. For example, "1,ABC;12,X-Y;" splits into three parts and
                         ' processes the first two. Without the trailing ";", the real last entry
@@ -317,7 +317,7 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("" & LokalServer & "")
+                            SqlStr.AppendLine("" & Deger1 & "")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -391,7 +391,7 @@ Public Class ClsEbFonk
 
                     ' Stamped only after a non-empty list has been loaded and every company
                     ' rebuilt without error.
-                    Ayarlar.Yaz("EfaturaFirstZipDate", Now.ToString("dd.MM.yyyy"))
+                    Ayar.Yaz("EfaturaFirstZipDate", Now.ToString("dd.MM.yyyy"))
 
                 End If
 
@@ -401,8 +401,8 @@ Public Class ClsEbFonk
                 ' Provider branch. The endpoint address comes from setting "1036" and the user
                 ' from "1035". The stored "1037" value passes through EbStrSifre before it is
                 ' sent.
-                Dim postbox As New evveBex.PostBoxServiceClient("", Ayarlar.Oku("1036"))
-                Dim GiriS As New evveBex.LoginType With {.appStr = "APP_STR_PLACEHOLDER", .source = "SOURCE_PLACEHOLDER", .version = "", .userName = Ayarlar.Oku("1035"), .passWord = clsEb.EbStrSifre((Ayarlar.Oku("1037")))}
+                Dim postbox As New evveBex.PostBoxServiceClient("", Ayar.Oku("1036"))
+                Dim GiriS As New evveBex.LoginType With {.appStr = "APP_STR_PLACEHOLDER", .source = "SOURCE_PLACEHOLDER", .version = "", .userName = Ayar.Oku("1035"), .passWord = DecodeChars((Ayar.Oku("1037")))}
                 Dim SDT As New evveBex.DocumentType
                 Dim zipRes As evveBex.base64BinaryData
                 Dim ArrayZipRes As Byte()
@@ -416,8 +416,8 @@ Public Class ClsEbFonk
                 Try
                     ' A failed delete here is ignored. FileMode.Create below truncates an existing
                     ' file anyway.
-                    If (File.Exists(TempDosyaAdi & SDT.fileName)) Then
-                        File.Delete(TempDosyaAdi & SDT.fileName)
+                    If (File.Exists(UygulamaYolu & SDT.fileName)) Then
+                        File.Delete(UygulamaYolu & SDT.fileName)
                     End If
                 Catch ex As Exception
 
@@ -428,15 +428,15 @@ Public Class ClsEbFonk
                 ArrayZipRes = zipRes.Value
                 ' This writes the whole archive from memory, so the entire list is held in a byte
                 ' array first.
-                StrStream = New IO.FileStream(TempDosyaAdi & SDT.fileName, IO.FileMode.Create)
+                StrStream = New IO.FileStream(UygulamaYolu & SDT.fileName, IO.FileMode.Create)
                 StrStream.Write(ArrayZipRes, 0, ArrayZipRes.Length)
                 StrStream.Close()
-                If (System.IO.File.Exists(TempDosyaAdi & SDT.fileName)) Then
-                    Using zipFile As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(TempDosyaAdi & SDT.fileName)
+                If (System.IO.File.Exists(UygulamaYolu & SDT.fileName)) Then
+                    Using zipFile As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(UygulamaYolu & SDT.fileName)
                         ' Only the last entry's path is kept, so each archive is expected to hold
                         ' one file. An empty archive leaves the path as "".
                         For Each entry As IO.Compression.ZipArchiveEntry In zipFile.Entries
-                            ZipPath = TempDosyaAdi & entry.FullName
+                            ZipPath = UygulamaYolu & entry.FullName
                         Next
                     End Using
                 Else
@@ -454,14 +454,14 @@ Public Class ClsEbFonk
                 Threading.Thread.Sleep(1000)
                 ' Extraction preserves folder names inside the archive. Such an entry lands in a
                 ' subfolder, and the stored path includes that subfolder.
-                IO.Compression.ZipFile.ExtractToDirectory(TempDosyaAdi & SDT.fileName, TempDosyaAdi)
+                IO.Compression.ZipFile.ExtractToDirectory(UygulamaYolu & SDT.fileName, UygulamaYolu)
 
                 ' SDT, zipRes and ArrayZipRes are reused for the PK list. The GB list data is not
                 ' needed again once it has been extracted.
                 SDT = postbox.getUserListNew(GiriS, evveBex.UserListType.PKLIST)
                 Try
-                    If (File.Exists(TempDosyaAdi & SDT.fileName)) Then
-                        File.Delete(TempDosyaAdi & SDT.fileName)
+                    If (File.Exists(UygulamaYolu & SDT.fileName)) Then
+                        File.Delete(UygulamaYolu & SDT.fileName)
                     End If
                 Catch ex As Exception
 
@@ -470,13 +470,13 @@ Public Class ClsEbFonk
                 ArrayZipRes = Nothing
                 zipRes = SDT.binaryData
                 ArrayZipRes = zipRes.Value
-                StrStream = New IO.FileStream(TempDosyaAdi & SDT.fileName, IO.FileMode.Create)
+                StrStream = New IO.FileStream(UygulamaYolu & SDT.fileName, IO.FileMode.Create)
                 StrStream.Write(ArrayZipRes, 0, ArrayZipRes.Length)
                 StrStream.Close()
-                If (System.IO.File.Exists(TempDosyaAdi & SDT.fileName)) Then
-                    Using zipFile As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(TempDosyaAdi & SDT.fileName)
+                If (System.IO.File.Exists(UygulamaYolu & SDT.fileName)) Then
+                    Using zipFile As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(UygulamaYolu & SDT.fileName)
                         For Each entry As IO.Compression.ZipArchiveEntry In zipFile.Entries
-                            ListPath = TempDosyaAdi & entry.FullName
+                            ListPath = UygulamaYolu & entry.FullName
                         Next
                     End Using
                 Else
@@ -489,7 +489,7 @@ Public Class ClsEbFonk
                 Catch ex As Exception
                 End Try
                 Threading.Thread.Sleep(1000)
-                IO.Compression.ZipFile.ExtractToDirectory(TempDosyaAdi & SDT.fileName, TempDosyaAdi)
+                IO.Compression.ZipFile.ExtractToDirectory(UygulamaYolu & SDT.fileName, UygulamaYolu)
                 postbox.Close()
 
 
@@ -505,7 +505,7 @@ Public Class ClsEbFonk
                 Dim SqlConn As New SqlConnection
                 Dim CmdRegistry As New SqlCommand
 
-                SqlConn.ConnectionString = "" & EbServerIPAdress & "" & LokalServer & ";" & LokalDatabase1 & ";" & LokalUser & ";" & LokalPass & ";"
+                SqlConn.ConnectionString = "" & EbServerIPAdress & "" & Deger1 & ";" & Deger2 & ";" & Deger3 & ";" & Deger4 & ";"
 
                 SqlConn.Open()
 
@@ -515,17 +515,17 @@ Public Class ClsEbFonk
                 ' Both list files must exist, or every table load and rebuild below is skipped.
                 If System.IO.File.Exists(ZipPath) And System.IO.File.Exists(ListPath) Then
                     If KaynakOK = False Then
-                        ' Replace changes every occurrence of the TempDosyaAdi text. The readers
+                        ' Replace changes every occurrence of the UygulamaYolu text. The readers
                         ' below then open these names under OrjYedirizini, so the files must be
                         ' present there.
-                        ZipPath = ZipPath.Replace(TempDosyaAdi, OrjYedirizini)
-                        ListPath = ListPath.Replace(TempDosyaAdi, OrjYedirizini)
+                        ZipPath = ZipPath.Replace(UygulamaYolu, OrjYedirizini)
+                        ListPath = ListPath.Replace(UygulamaYolu, OrjYedirizini)
                     End If
 
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & LokalServer & "")
+                    SqlStr.AppendLine("" & Deger1 & "")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
@@ -597,7 +597,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & LokalServer & "")
+                    SqlStr.AppendLine("" & Deger1 & "")
                     ' The same GIB_EFAT rebuild and Ceporta pruning as in the licence-service
                     ' branch.
                     SqlStr.AppendLine("DELETE FROM GIB_EFAT")
@@ -930,14 +930,14 @@ Public Class ClsEbFonk
 
                     ' The same per-company rebuild as in the licence-service branch. The counts
                     ' are read before the DELETE in each batch.
-                    If (Ayarlar.Oku("AktifKullanicilar") <> "") Then
+                    If (Ayar.Oku("AktifKullanicilar") <> "") Then
                         Dim GB_aliaslar As String()
                         Dim SC_alias As String
                         Dim SC_Sayisi As String
                         Dim AktifEFtRes As Boolean
                         Dim GIBDurum As Boolean = False
                         Dim GIBIDurum As Boolean = False
-                        GB_aliaslar = Ayarlar.Oku("AktifKullanicilar").Split(";")
+                        GB_aliaslar = Ayar.Oku("AktifKullanicilar").Split(";")
                         For I As Integer = 0 To GB_aliaslar.Length - 2
                             Dim AlSC As String() = GB_aliaslar(I).Split(",")
                             SC_Sayisi = Format(Val(AlSC(0)), "000")
@@ -1000,7 +1000,7 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("" & LokalServer & "")
+                            SqlStr.AppendLine("" & Deger1 & "")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -1067,7 +1067,7 @@ Public Class ClsEbFonk
 
                 ' Stamped once the provider lists have passed the freshness check. This holds even
                 ' when a missing list file skipped the database work.
-                Ayarlar.Yaz("EfaturaFirstZipDate", Now.ToString("dd.MM.yyyy"))
+                Ayar.Yaz("EfaturaFirstZipDate", Now.ToString("dd.MM.yyyy"))
                 GC.SuppressFinalize(GiriS)
                 GC.SuppressFinalize(SDT)
                 GC.SuppressFinalize(zipRes)

@@ -3,11 +3,11 @@ Imports System.Data.SqlClient
 Public Class FrmChGuncelle
     Private Sub btGuncelle_Click(sender As Object, e As EventArgs) Handles btGuncelle.Click
         Try
-            Fnksyn.MssqlVeritabaniSec(Nothing)
-            Fnksyn.MssqlBaglantisiniAc()
+            LoadSettings()
+            ShowWaitCursor()
             Dim sqlbgl As New SqlConnection
             Dim sqlstr As New SqlCommand
-            sqlbgl.ConnectionString = "Data Source=" & mssSunucu & ";Initial Catalog=" & mssDBAdi & ";uid='" & mssKullanici & "';pwd='" & mssSifre & "';Application Name='" & mssUygulamaAdi & "'"
+            sqlbgl.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";uid='" & Deger3 & "';pwd='" & Deger4 & "';Application Name='" & My.Application.Info.AssemblyName & "'"
             sqlbgl.Open()
             sqlstr.Connection = sqlbgl
             sqlstr.CommandTimeout = 3600
@@ -34,35 +34,35 @@ Public Class FrmChGuncelle
             sqlstr.Parameters("@p7").Value = txtUlkeKodu.Text.Trim ' Ülke kodu
             sqlstr.Parameters("@p8").Value = txtUlke.Text.Trim ' Ülkeİsmi
             ' The shared builder is cleared first so text from an earlier query is not sent again.
-            sorguCumleciSB.Clear()
-            sorguCumleciSB.AppendLine("Update te_Cari Set ")
+            A.ModGenel.SqlStr.Clear()
+            A.ModGenel.SqlStr.AppendLine("Update te_Cari Set ")
             ' Frm is added only when lbFrmVt holds a value; otherwise the column keeps its stored
             ' value.
             If Not lbFrmVt.Text = "" Then
                 sqlstr.Parameters.Add("@p9", SqlDbType.VarChar).Value = lbFrmVt.Text
-                sorguCumleciSB.AppendLine("Frm = @p9,") ' bireysel müşteri için tanımlanmış firma no
+                A.ModGenel.SqlStr.AppendLine("Frm = @p9,") ' bireysel müşteri için tanımlanmış firma no
             End If
             ' VD2 is always written, so an empty lbFrmNr stores an empty string.
             sqlstr.Parameters.Add("@p10", SqlDbType.VarChar).Value = lbFrmNr.Text
-            sorguCumleciSB.AppendLine("VD2 = @p10,") ' firma numarası
+            A.ModGenel.SqlStr.AppendLine("VD2 = @p10,") ' firma numarası
             ' Every optional SET part ends with a comma and the last one does not, so the list
             ' stays valid whether or not Frm is added.
-            sorguCumleciSB.AppendLine("ChKodu = @p0, Unvan1 = @p1, SahisFirma = @p2,") ' Cari Kodu, Cari Ünvanı, Sahıs Firması Mı?
-            sorguCumleciSB.AppendLine("VergiNu = @p3, TcKN = @p4, SahisAdi = @p5,") ' Vergi Numarası, Tc Kimlik No, Adı
-            sorguCumleciSB.AppendLine("SahisSoyadi = @p6, AdresUlkeKodu = @p7,") ' Soyadı, Ülke Kodu
+            A.ModGenel.SqlStr.AppendLine("ChKodu = @p0, Unvan1 = @p1, SahisFirma = @p2,") ' Cari Kodu, Cari Ünvanı, Sahıs Firması Mı?
+            A.ModGenel.SqlStr.AppendLine("VergiNu = @p3, TcKN = @p4, SahisAdi = @p5,") ' Vergi Numarası, Tc Kimlik No, Adı
+            A.ModGenel.SqlStr.AppendLine("SahisSoyadi = @p6, AdresUlkeKodu = @p7,") ' Soyadı, Ülke Kodu
             ' ChKodu is set to the same value it is matched on, so the key never changes; every
             ' row with that code gets these values.
-            sorguCumleciSB.AppendLine("Ulke = @p8 Where ChKodu = @p0") ' Ülke
-            sqlstr.CommandText = sorguCumleciSB.ToString
+            A.ModGenel.SqlStr.AppendLine("Ulke = @p8 Where ChKodu = @p0") ' Ülke
+            sqlstr.CommandText = A.ModGenel.SqlStr.ToString
             Dim sqlsonuc As Integer = sqlstr.ExecuteNonQuery
             sqlstr.Dispose()
             sqlbgl.Dispose()
-            Fnksyn.MssqlBaglantisiniKapat()
+            ResetCursor()
             ' The dialog closes only after a successful update; on an error it stays open.
             Close()
         Catch ex As Exception
-            Fnksyn.MssqlBaglantisiniKapat()
-            Fnksyn.Hata(ex.Message, "FrmChGuncelle > btGuncelle_Click")
+            ResetCursor()
+            ShowMessage(ex.Message, "Hata")
         End Try
     End Sub
 

@@ -7,30 +7,6 @@ Imports System.ServiceProcess
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TxtVT As TextBox
-    Friend WithEvents TxtSif As TextBox
-    Friend WithEvents TxtKul As TextBox
-    Friend WithEvents TxtSunucu As TextBox
-    Friend WithEvents TxtWsPass As TextBox
-    Friend WithEvents TxtWsUser As TextBox
-    Friend WithEvents TxtWsUrl As TextBox
-    Friend WithEvents LbDurum As Label
-    Friend WithEvents btSrvIslem As Button
-    Friend WithEvents BtServisiKaldir As Button
-    Friend WithEvents NduSaat As NumericUpDown
-    Friend WithEvents TxtLsKey As TextBox
-    Friend WithEvents LbLstRun As Label
-    Friend WithEvents LbNxtRun As Label
-    Friend WithEvents BtGuncelle As Button
-    Friend WithEvents LbVerisyon As Label
-    Friend WithEvents LbPV As Label
-    Friend WithEvents CbAlternatif As CheckBox
-    Friend WithEvents Label12 As Label
-    Friend WithEvents DgvH As DataGridView
-    Friend WithEvents BtHKaydet As Button
-    Friend WithEvents DtHariclerBindingSource As BindingSource
-    Friend WithEvents VKNTCKNODataGridViewTextBoxColumn As DataGridViewTextBoxColumn
-
     Dim t As Thread
 
     Dim dtFL As dsEB.dtFirmaLstDataTable
@@ -46,8 +22,9 @@ Partial Public Class FrmMain
 
         Dim IsNetwork As Boolean = My.Application.IsNetworkDeployed
         If IsNetwork = True Then
-            ' CurrentDeployment is only available when network deployed, hence the check above.
-            Me.Text = Me.Text & " - Sürüm : " & System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.ToString() & " Oluşturma : " + verisyon.ToString("dd/MM/yyyy")
+            ' CurrentDeployment is only available when network deployed, hence the check above. The
+            ' lambda is compiled only here, so FrmMain_Load runs where ApplicationDeployment is missing.
+            Me.Text = Me.Text & " - Sürüm : " & (Function() System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.ToString())() & " Oluşturma : " + verisyon.ToString("dd/MM/yyyy")
         Else
             Me.Text = Me.Text & " Oluşturma : " & verisyon.ToString("dd/MM/yyyy")
         End If
@@ -79,13 +56,13 @@ Partial Public Class FrmMain
         Ayar.OkuT(Pkey, TxtLsKey)
         Ayar.OkuT(Psunucu, TxtSunucu)
         Ayar.OkuT(Pvt, TxtKul)
-        TxtSif.Text = myclass1.DeCrypting(Ayar.Oku(Pp))
+        TxtSif.Text = DecodeChars(Ayar.Oku(Pp))
         Ayar.OkuT(PSvt, TxtVT)
 
         Ayar.OkuT(Pdis, TxtWsUrl)
         If TxtWsUrl.Text = "" Then TxtWsUrl.Text = "http://updates.example/ok/eb.asmx"
         Ayar.OkuT(PwsUser, TxtWsUser)
-        TxtWsPass.Text = myclass1.DeCrypting(Ayar.Oku(PwsPass))
+        TxtWsPass.Text = DecodeChars(Ayar.Oku(PwsPass))
 
 
         If Ayar.Oku(Psure) = "" Then
@@ -105,28 +82,45 @@ Partial Public Class FrmMain
             Try
                 ' A missing file does not throw here; it gives a 1601 date, which also counts as
                 ' more than 30 days.
-                Dim creation = IO.File.GetCreationTime(Pcreate)
+                Dim creation = IO.File.GetCreationTime(DosyaYolu)
                 ' DateDiff with Day counts calendar-day boundaries crossed, so a file created on
                 ' day 1 gives 31 on day 32, the first day this branch runs.
                 If (DateDiff(DateInterval.Day, creation, Now, Microsoft.VisualBasic.FirstDayOfWeek.Sunday, Microsoft.VisualBasic.FirstWeekOfYear.Jan1) > 30) Then 'Sure Dolmus
                     Dim s As MsgBoxResult
                     s = MsgBox("Kurulum 30 gün sonra tamamlanacak ve İzdeşlik Ayarlarına Değiştirilecektir" & vbCrLf & "Bu Yapılmamışsa Yapınız", MsgBoxStyle.OkOnly)
-                    AyaraDon = True
+                    Kilitli = True
                 End If
             Catch ex As Exception
                 ' A creation time that cannot be read is treated the same as an expired one.
-                AyaraDon = True
+                Kilitli = True
             End Try
         End If
         WinSrvDurum()
 
     End Sub
 
+    Private Sub BtKaydet_Click(sender As Object, e As EventArgs) Handles BtKaydet.Click
+        ' Every field FrmMain_Load reads goes back under its key; passwords through EncodeChars.
+        Try
+            Ayar.YazT(Pkey, TxtLsKey)
+            Ayar.YazT(Psunucu, TxtSunucu)
+            Ayar.YazT(Pvt, TxtKul)
+            Ayar.Yaz(Pp, EncodeChars(TxtSif.Text))
+            Ayar.YazT(PSvt, TxtVT)
+            Ayar.YazT(Pdis, TxtWsUrl)
+            Ayar.YazT(PwsUser, TxtWsUser)
+            Ayar.Yaz(PwsPass, EncodeChars(TxtWsPass.Text))
+            LoadSettings()
+        Catch ex As Exception
+            ShowMessage(ex.Message, "Hata")
+        End Try
+    End Sub
+
     Private Sub FrmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         Try
             ' Only rows with EN_AZ = 1 are stored, as "NR,DBNAME;" pairs, for example "3,A;7,B;".
             ' With none selected, an empty string is written over the previous list.
-            Dim fL() As dsEB.dtFirmaLstRow = dtFL.Select(CStr("EN_AZ = 1"))
+            Dim fL() As dsEB.dtFirmaLstRow = dtFirmaLst.Select(CStr("EN_AZ = 1"))
             Dim s As String = ""
             For I As Integer = 0 To fL.Length - 1
                 s = s + fL(I).NR.ToString + "," + fL(I).DBNAME.ToString + ";"
@@ -159,14 +153,14 @@ Partial Public Class FrmMain
         Try
             ' Service start and remove stay disabled when c holds a double backslash or names a
             ' network drive.
-            If c.Contains("\\") Then
+            If UygulamaYolu.Contains("\\") Then
                 btSrvIslem.Enabled = False
                 BtServisiKaldir.Enabled = False
                 KurmaYetki = False
                 Exit Sub
-            ElseIf c.Contains(":\") Then
+            ElseIf UygulamaYolu.Contains(":\") Then
                 ' The first three characters, such as "D:\", match the format of DriveInfo.Name.
-                Dim drv As String = Mid(c, 1, 3)
+                Dim drv As String = Mid(UygulamaYolu, 1, 3)
                 Dim allDrives() As DriveInfo = DriveInfo.GetDrives()
                 For Each Dri In allDrives
                     If Dri.Name = drv Then

@@ -15,6 +15,14 @@ Partial Public Class FrmMain
 #Region "Windows Servisini Yönetme"
 
     ''' <summary>
+    ''' Ends a service or list operation: the wait cursor goes and the service state is shown again.
+    ''' </summary>
+    Private Sub MecburiGuncelleme()
+        ResetCursor()
+        WinSrvDurum()
+    End Sub
+
+    ''' <summary>
     ''' Errors are swallowed so the polling timer keeps ticking.
     ''' </summary>
     Private Sub TmrSrvDurum_Tick(sender As System.Object, e As System.EventArgs) Handles TmrSrvDurum.Tick
@@ -25,26 +33,26 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub btSrvIslem_Click(sender As System.Object, e As System.EventArgs) Handles btSrvIslem.Click
-        IslemBaslat(Nothing)
+        ShowWaitCursor(Nothing)
         If TxtLsKey.Text = "ANA_LISANS_ANAHTARI" Then
             Try
                 ' Whole days from the list file's creation time to now. Created 31 days ago gives
                 ' 31 and locks; exactly 30 does not.
-                If DateDiff(DateInterval.Day, File.GetCreationTime(XpCls.LstDosya), Now) > 30 Then
+                If DateDiff(DateInterval.Day, File.GetCreationTime(DosyaYolu), Now) > 30 Then
                     MecburiGuncelleme()
                     MsgBox("Mükellef listesi 30 günden eski, program kilitlendi.")
-                    XpCls.Kilitli = True
+                    Kilitli = True
                 End If
             Catch ex As Exception
-                XpCls.Kilitli = True
+                Kilitli = True
             End Try
             ' Kilitli is only ever set to True here, so once locked every later click exits at
             ' this check.
-            If XpCls.Kilitli = True Then
+            If Kilitli = True Then
                 MecburiGuncelleme()
                 Exit Sub
             End If
-        ElseIf Not DosyaKontrol() Then
+        ElseIf Not CheckLicense() Then
             MecburiGuncelleme()
             Exit Sub
         End If
@@ -74,19 +82,19 @@ Partial Public Class FrmMain
                         myAssemblyInstaller.Rollback(myReturnValues)
                     Catch exept As Exception
                     End Try
-                    myMb(ex.Message, "Hata")
+                    ShowMessage(ex.Message, "Hata")
                 End Try
             Case "Servisi Başlat"
                 Try
                     Scntrl.Start()
                 Catch ex As Exception
-                    myMb(ex.Message, "Hata")
+                    ShowMessage(ex.Message, "Hata")
                 End Try
             Case "Servisi Durdur"
                 Try
                     Scntrl.[Stop]()
                 Catch ex As Exception
-                    myMb(ex.Message, "Hata")
+                    ShowMessage(ex.Message, "Hata")
                 End Try
         End Select
         btSrvIslem.Enabled = True
@@ -94,7 +102,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub BtServisiKaldir_Click(sender As System.Object, e As System.EventArgs) Handles BtServisiKaldir.Click
-        IslemBaslat(Nothing)
+        ShowWaitCursor(Nothing)
         Dim myReturnValues As IDictionary = New Hashtable()
         Dim myAssemblyInstaller As AssemblyInstaller
         myAssemblyInstaller = New AssemblyInstaller(GetType(SrvEMK).Assembly, Nothing)
@@ -118,23 +126,23 @@ Partial Public Class FrmMain
 #Region "Mükellef Listesini Güncelleme"
 
     Private Sub BtMukellefIndir_Click(sender As System.Object, e As System.EventArgs) Handles BtMukellefIndir.Click
-        IslemBaslat(Nothing)
+        ShowWaitCursor(Nothing)
         If TxtLsKey.Text = "ANA_LISANS_ANAHTARI" Then
             Try
-                If DateDiff(DateInterval.Day, File.GetCreationTime(XpCls.LstDosya), Now) > 30 Then
+                If DateDiff(DateInterval.Day, File.GetCreationTime(DosyaYolu), Now) > 30 Then
                     MecburiGuncelleme()
                     MsgBox("Mükellef listesi 30 günden eski, program kilitlendi.")
-                    XpCls.Kilitli = True
+                    Kilitli = True
                 End If
             Catch ex As Exception
-                XpCls.Kilitli = True
+                Kilitli = True
             End Try
-            If XpCls.Kilitli = True Then
+            If Kilitli = True Then
                 MecburiGuncelleme()
                 Exit Sub
             End If
         ElseIf DosyaKontrolu Then
-            If Not DosyaKontrol() Then
+            If Not CheckLicense() Then
                 MecburiGuncelleme()
                 Exit Sub
             End If
@@ -143,7 +151,7 @@ Partial Public Class FrmMain
                 MecburiGuncelleme()
                 Exit Sub
             End If
-            If Not SifreCoz(XpCls.DosyaICerik.Oku("LisansAnahtari")) = TxtLsKey.Text Then
+            If Not DecodeChars(Ayar.Oku("LisansAnahtari")) = TxtLsKey.Text Then
                 MecburiGuncelleme()
                 Exit Sub
             End If

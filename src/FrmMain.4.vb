@@ -11,30 +11,30 @@ Partial Public Class FrmMain
         If Not (e.ColumnIndex = 7 Or e.ColumnIndex = 8) Then Exit Sub
         Dim rowIndex As Int32 = e.RowIndex
         Try
-            AppUtil.ShowProgress(Nothing)
+            ShowWaitCursor(Nothing)
             ' The 30-day limit applies only when the key box holds exactly this literal. Any other
             ' key skips the check entirely.
             If TxtLsKey.Text = "ABC123" Then
                 Try
-                    Dim createdAt As DateTime = IO.File.GetCreationTime(AppGlobals.LicenseFilePath)
+                    Dim createdAt As DateTime = IO.File.GetCreationTime(DosyaYolu)
                     ' DateDiff by Day counts calendar-day boundaries crossed, not 24-hour spans. A
                     ' file created at 23:59 counts as one day old at 00:01. Day 30 still passes;
                     ' day 31 blocks.
                     Dim oDayDiff As Long = DateDiff(DateInterval.Day, createdAt, Now)
                     If oDayDiff > 30 Then
-                        AppUtil.CloseProgress()
+                        ResetCursor()
                         Dim result As [MsgBoxResult] = MsgBox("BU PROGRAM DENEME SÜRÜMÜ OLUP SÜRENİZ DOLMUŞTUR.")
-                        AppGlobals.TrialExpired = True
+                        Kilitli = True
                     End If
                 Catch ex As Exception
                     ' Any failure while reading the license file's creation time also counts as
                     ' expired, but without showing the message.
-                    AppGlobals.TrialExpired = True
+                    Kilitli = True
                 End Try
                 ' TrialExpired is global and nothing in this method resets it. Once set, every
                 ' later click returns here without touching the database.
-                If AppGlobals.TrialExpired Then
-                    AppUtil.CloseProgress()
+                If Kilitli Then
+                    ResetCursor()
                     Return
                 End If
 
@@ -52,10 +52,10 @@ Partial Public Class FrmMain
             Dim mtuVar As Boolean = False
             Dim smtuVar As Boolean = False
 
-            AppUtil.UpdateProgress()
+            ShowWaitCursor()
             Dim conn As New SqlClient.SqlConnection
             Dim cmd As New SqlClient.SqlCommand
-            conn.ConnectionString = "Data Source=" & AppGlobals.SqlServer & ";Initial Catalog=" & AppGlobals.SqlDatabase & ";Persist Security Info=True;User ID=" & AppGlobals.SqlUser & ";Password=" & AppGlobals.SqlPassword & StringTable.GetText(921) & AppGlobals.SqlOptions & StringTable.GetText(958)
+            conn.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";Persist Security Info=True;User ID=" & Deger3 & ";Password=" & Deger4 & StringPool.GetString(921) & EbServerIPAdress & StringPool.GetString(958)
             conn.Open()
             cmd.Connection = conn
             ' Each command here may run up to 3600 seconds (one hour) before timing out.
@@ -66,9 +66,9 @@ Partial Public Class FrmMain
                     ' SqlText is one shared builder, and sb only points at that same instance.
                     ' Every command must clear it first, or the previous statement's text would
                     ' run again in front of the new one.
-                    Dim sb As System.Text.StringBuilder = AppGlobals.SqlText.Clear
-                    sb = AppGlobals.SqlText.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringTable.GetText(3392))
-                    cmd.CommandText = AppGlobals.SqlText.ToString
+                    Dim sb As System.Text.StringBuilder = SqlStr.Clear
+                    sb = SqlStr.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringPool.GetString(3392))
+                    cmd.CommandText = SqlStr.ToString
                     Dim reader As SqlDataReader = cmd.ExecuteReader
                     If reader.Read Then
                         If reader(0) > 0 Then
@@ -82,9 +82,9 @@ Partial Public Class FrmMain
                     ' The reader must be closed before the next command runs on this connection,
                     ' or that command fails.
                     reader.Close()
-                    sb = AppGlobals.SqlText.Clear
-                    sb = AppGlobals.SqlText.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringTable.GetText(3457))
-                    cmd.CommandText = AppGlobals.SqlText.ToString
+                    sb = SqlStr.Clear
+                    sb = SqlStr.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringPool.GetString(3457))
+                    cmd.CommandText = SqlStr.ToString
                     reader = cmd.ExecuteReader
                     If reader.Read Then
                         If reader(0) > 0 Then
@@ -97,83 +97,83 @@ Partial Public Class FrmMain
                     End If
                     reader.Close()
 
-                    sb = AppGlobals.SqlText.Clear
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(961))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(33449))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1168))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1247))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1314))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1385))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1444))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1501))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1564))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1627))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1676))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1731))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1792))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1845))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1914))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1983))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(2086))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(2374))
-                    sb = AppGlobals.SqlText.AppendLine("")
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(2403))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(2530))
-                    sb = AppGlobals.SqlText.AppendLine("")
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1240))
-                    sb = AppGlobals.SqlText.AppendLine("")
-                    cmd.CommandText = AppGlobals.SqlText.ToString
+                    sb = SqlStr.Clear
+                    sb = SqlStr.AppendLine(StringPool.GetString(961))
+                    sb = SqlStr.AppendLine(StringPool.GetString(33449))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1247))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1314))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1385))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1444))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1501))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1564))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1627))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1676))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1731))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1792))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1845))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1914))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1983))
+                    sb = SqlStr.AppendLine(StringPool.GetString(2086))
+                    sb = SqlStr.AppendLine(StringPool.GetString(2374))
+                    sb = SqlStr.AppendLine("")
+                    sb = SqlStr.AppendLine(StringPool.GetString(2403))
+                    sb = SqlStr.AppendLine(StringPool.GetString(2530))
+                    sb = SqlStr.AppendLine("")
+                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
+                    sb = SqlStr.AppendLine("")
+                    cmd.CommandText = SqlStr.ToString
                     ' The two counts above must be taken first, because the report text below
                     ' branches on mtuVar and smtuVar.
                     Dim insertCount As Int32 = cmd.ExecuteNonQuery
 
                     '---------------- RAPOR OLUSTUR --------------
-                    sb = AppGlobals.SqlText.Clear
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(961))
+                    sb = SqlStr.Clear
+                    sb = SqlStr.AppendLine(StringPool.GetString(961))
                     ' `vkn = ""` is also true when vkn is Nothing, so a missing tax number leaves
                     ' this clause out too.
                     If Not vkn = "" Then
-                        sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(990) & Replace(vkn, "'", "''") & StringTable.GetText(1001))
+                        sb = SqlStr.AppendLine(StringPool.GetString(990) & Replace(vkn, "'", "''") & StringPool.GetString(1001))
                     End If
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(33621) & firmaNo & StringTable.GetText(33771))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1168))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(33776))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(33837) & firmaNo & StringTable.GetText(1001))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(33948) & firmaNo & StringTable.GetText(33977))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(33996))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34021))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1168))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34026))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34057))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1168))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34142))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34191))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(3669))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(3710))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34226))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34323) & firmaNo & StringTable.GetText(34392))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1168))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34485) & firmaNo & StringTable.GetText(34671))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(3567))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(3618))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(3753))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(3806))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(34760) & AppGlobals.SqlDatabase & StringTable.GetText(35206))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(35374))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1168))
+                    sb = SqlStr.AppendLine(StringPool.GetString(33621) & firmaNo & StringPool.GetString(33771))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
+                    sb = SqlStr.AppendLine(StringPool.GetString(33776))
+                    sb = SqlStr.AppendLine(StringPool.GetString(33837) & firmaNo & StringPool.GetString(1001))
+                    sb = SqlStr.AppendLine(StringPool.GetString(33948) & firmaNo & StringPool.GetString(33977))
+                    sb = SqlStr.AppendLine(StringPool.GetString(33996))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34021))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34026))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34057))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34142))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34191))
+                    sb = SqlStr.AppendLine(StringPool.GetString(3669))
+                    sb = SqlStr.AppendLine(StringPool.GetString(3710))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34226))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34323) & firmaNo & StringPool.GetString(34392))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34485) & firmaNo & StringPool.GetString(34671))
+                    sb = SqlStr.AppendLine(StringPool.GetString(3567))
+                    sb = SqlStr.AppendLine(StringPool.GetString(3618))
+                    sb = SqlStr.AppendLine(StringPool.GetString(3753))
+                    sb = SqlStr.AppendLine(StringPool.GetString(3806))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34760) & Deger2 & StringPool.GetString(35206))
+                    sb = SqlStr.AppendLine(StringPool.GetString(35374))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
 
                     ' Each of the four gibVeri/mtuVar combinations appends a different statement
                     ' for the company.
                     If gibVeri And mtuVar Then
-                        sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(26035) & firmaNo & StringTable.GetText(35401))
+                        sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35401))
                     Else
                         If (Not gibVeri And mtuVar) Then
-                            sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(26035) & firmaNo & StringTable.GetText(35581))
+                            sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35581))
                         Else
                             If gibVeri And Not mtuVar Then
-                                sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(26035) & firmaNo & StringTable.GetText(35725))
+                                sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35725))
                             Else
-                                sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(26035) & firmaNo & StringTable.GetText(35857))
+                                sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35857))
                             End If
                         End If
 
@@ -182,53 +182,53 @@ Partial Public Class FrmMain
 
                     ' smtuVar has only two outcomes: both flags true, or anything else.
                     If gibVeri And smtuVar Then
-                        sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(26035) & firmaNo & StringTable.GetText(35952))
+                        sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35952))
                     Else
-                        sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(26035) & firmaNo & StringTable.GetText(36202))
+                        sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(36202))
                     End If
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1240))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1240))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1240))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(36352))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(32633))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(1240))
-                    sb = AppGlobals.SqlText.AppendLine("")
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(36361) & firmaNo & StringTable.GetText(36454) & firmaNo & StringTable.GetText(36483))
-                    cmd.CommandText = AppGlobals.SqlText.ToString
+                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
+                    sb = SqlStr.AppendLine(StringPool.GetString(36352))
+                    sb = SqlStr.AppendLine(StringPool.GetString(32633))
+                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
+                    sb = SqlStr.AppendLine("")
+                    sb = SqlStr.AppendLine(StringPool.GetString(36361) & firmaNo & StringPool.GetString(36454) & firmaNo & StringPool.GetString(36483))
+                    cmd.CommandText = SqlStr.ToString
                     Dim reportCount As Int32 = cmd.ExecuteNonQuery
 
                 ElseIf islem = "H" Then
-                    Dim sb As System.Text.StringBuilder = AppGlobals.SqlText.Clear
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(961))
+                    Dim sb As System.Text.StringBuilder = SqlStr.Clear
+                    sb = SqlStr.AppendLine(StringPool.GetString(961))
                     If Not vkn = "" Then
-                        sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(990) & Replace(vkn, "'", "''") & StringTable.GetText(1001))
+                        sb = SqlStr.AppendLine(StringPool.GetString(990) & Replace(vkn, "'", "''") & StringPool.GetString(1001))
                     End If
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(36506) & firmaNo & StringTable.GetText(36454) & firmaNo & StringTable.GetText(36483))
-                    sb = AppGlobals.SqlText.AppendLine(StringTable.GetText(36601) & firmaNo)
-                    cmd.CommandText = AppGlobals.SqlText.ToString
+                    sb = SqlStr.AppendLine(StringPool.GetString(36506) & firmaNo & StringPool.GetString(36454) & firmaNo & StringPool.GetString(36483))
+                    sb = SqlStr.AppendLine(StringPool.GetString(36601) & firmaNo)
+                    cmd.CommandText = SqlStr.ToString
                     cmd.ExecuteNonQuery()
 
                 End If
                 ' The list is refreshed after both column-7 paths, so the grid shows the new state
                 ' of the row.
-                RefreshFirmalar()
+                Yenile()
             ElseIf e.ColumnIndex = 8 Then
-                AppUtil.LoadFirmaDetail(vkn, firmaNo)
-                FrmFirmaDetail.lbFrmVt.Text = vkn
-                FrmFirmaDetail.lbFrmNr.Text = firmaNo
+                LoadCariData(vkn, firmaNo)
+                FrmHC.lbFrmVt.Text = vkn
+                FrmHC.lbFrmNr.Text = firmaNo
                 ' ShowDialog is modal, so the progress display is closed only after the dialog is
                 ' dismissed.
-                FrmFirmaDetail.ShowDialog(Me)
+                FrmHC.ShowDialog(Me)
 
             End If
-            AppUtil.CloseProgress()
+            ResetCursor()
             cmd.Dispose()
             conn.Dispose()
 
         Catch ex As Exception
             ' Every failure closes the progress display, including database errors and cast errors
             ' from the row's cells.
-            AppUtil.CloseProgress()
+            ResetCursor()
             Dim oSystemMessage As New System.Text.StringBuilder("")
             oSystemMessage.Clear()
             oSystemMessage.AppendLine(ex.Message)
@@ -239,7 +239,7 @@ Partial Public Class FrmMain
             ' GetFileLineNumber returns 0 when no debug symbols are available.
             oSystemMessage.AppendLine(String.Concat("Source Line=", st1.GetFrame(0).GetFileLineNumber().ToString()))
             oSystemMessage.AppendLine(ex.StackTrace)
-            AppUtil.ShowError(oSystemMessage.ToString, "ListeListe")
+            ShowMessage(oSystemMessage.ToString, "Hata")
         End Try
 
 

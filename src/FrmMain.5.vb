@@ -16,17 +16,43 @@ Partial Public Class FrmMain
     Private dtAlternatif As dsEB.dtHariclerDataTable
 
 
+    ''' <summary>
+    ''' Fills the company list from SQL Server, marks EN_AZ on the companies of the saved list and
+    ''' shows it in the grid. An error reaches the user.
+    ''' </summary>
+    Private Sub Yenile()
+        Try
+            ShowWaitCursor()
+            Dim conn As New SqlConnection("Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";User ID=" & Deger3 & ";Password=" & Deger4 & ";" & EbServerIPAdress)
+            Dim comm As New SqlCommand("SELECT NR, NAME, ACCEPTEINV, USEEARCHIVE, USEEDESPATCH, DB_NAME() AS DBNAME FROM L_CAPIFIRM ORDER BY NR", conn)
+            conn.Open()
+            dtFirmaLst.Clear()
+            dtFirmaLst.Load(comm.ExecuteReader)
+            comm.Dispose()
+            conn.Dispose()
+            Dim kayitli As String = ";" & Ayar.Oku(Pfr)
+            For Each satir As dsEB.dtFirmaLstRow In dtFirmaLst.Rows
+                satir("EN_AZ") = If(kayitli.Contains(";" & satir.NR & "," & satir.DBNAME & ";"), 1, 0)
+            Next
+            GgvFirmalar.DataSource = dtFirmaLst
+            ResetCursor()
+        Catch ex As Exception
+            ResetCursor()
+            ShowMessage(ex.Message, "Hata")
+        End Try
+    End Sub
+
     Private Sub GgvFirmalar_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GgvFirmalar.CellEndEdit
 
         If e.RowIndex >= 0 Then
-            Dim drs() As dsEB.dtFirmaLstRow = dtFirmaLst.Select(Modul.ReadTag(30433))
+            Dim drs() As dsEB.dtFirmaLstRow = dtFirmaLst.Select(StringPool.GetString(30433))
 
             Dim gDBNames As String = ""
 
             For i As Integer = 0 To drs.Length - 1
-                gDBNames &= drs(i).NR.ToString & Modul.ReadTag(30444) & drs(i).DBNAME.ToString & Modul.ReadTag(958)
+                gDBNames &= drs(i).NR.ToString & StringPool.GetString(30444) & drs(i).DBNAME.ToString & StringPool.GetString(958)
             Next
-            My_Application.v_Setting.Yaz(Modul.ReadTag(3091), gDBNames)
+            Ayar.Yaz(StringPool.GetString(3091), gDBNames)
 
         End If
 
@@ -38,11 +64,11 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub NduSaat_Click(sender As Object, e As EventArgs) Handles NduSaat.Click
-        My_Application.v_Setting.Yaz(Modul.ReadTag(547), NduSaat.Value.ToString)
-        My_Application.v_Timer.Interval = 3600000 * Val(NduSaat.Value)
+        Ayar.Yaz(StringPool.GetString(547), NduSaat.Value.ToString)
+        YenilemeZamanlayici.Interval = 3600000 * Val(NduSaat.Value)
 
-        If dtTemp And LbDurum.Text = Modul.ReadTag(30560) Then
-            My_Application.v_Setting.Yaz(Modul.ReadTag(534), Now.AddHours(Val(My_Application.v_Setting.Oku(Modul.ReadTag(547)))).ToString(Modul.ReadTag(552)))
+        If dtTemp And LbDurum.Text = StringPool.GetString(30560) Then
+            Ayar.Yaz(StringPool.GetString(534), Now.AddHours(Val(Ayar.Oku(StringPool.GetString(547)))).ToString(StringPool.GetString(552)))
 
         End If
 
@@ -50,9 +76,9 @@ Partial Public Class FrmMain
 
     Private Sub LlbDalvevikBilgisayar_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LlbDalvevikBilgisayar.LinkClicked
         Try
-            Process.Start(Modul.ReadTag(28948))
+            Process.Start(StringPool.GetString(28948))
         Catch ex As Exception
-            Process.Start(Modul.ReadTag(36678), Modul.ReadTag(28948))
+            Process.Start(StringPool.GetString(36678), StringPool.GetString(28948))
         End Try
     End Sub
 
@@ -67,45 +93,45 @@ Partial Public Class FrmMain
     Private Sub thread4()
         Try
 
-            Win.ExProc(Nothing)
+            ShowWaitCursor(Nothing)
 
-            If btSrvIslem.Text = Modul.ReadTag(30579) Then
+            If btSrvIslem.Text = StringPool.GetString(30579) Then
                 btSrvIslem.Invoke(Sub() btSrvIslem_Click(btSrvIslem, EventArgs.Empty))
             End If
             BtGuncelle.Invoke(Sub() BtGuncelle.Enabled = False)
-            Dim srvAdres As String = Modul.ReadTag(36695)
+            Dim srvAdres As String = StringPool.GetString(36695)
 
             Dim exeler(3) As String
-            exeler(0) = Modul.ReadTag(36808)
-            exeler(1) = Modul.ReadTag(36865)
-            exeler(2) = Modul.ReadTag(36908)
-            exeler(3) = Modul.ReadTag(36951)
+            exeler(0) = StringPool.GetString(36808)
+            exeler(1) = StringPool.GetString(36865)
+            exeler(2) = StringPool.GetString(36908)
+            exeler(3) = StringPool.GetString(36951)
 
             Dim komut As New Net.WebClient
 
             For i As Integer = 0 To 3
 
-                If System.IO.File.Exists(My_Application.v_APPDIR & Modul.ReadTag(36994) & exeler(i)) Then
-                    System.IO.File.Delete(My_Application.v_APPDIR & Modul.ReadTag(36994) & exeler(i))
+                If System.IO.File.Exists(UygulamaYolu & StringPool.GetString(36994) & exeler(i)) Then
+                    System.IO.File.Delete(UygulamaYolu & StringPool.GetString(36994) & exeler(i))
 
                 End If
             Next
             For i As Integer = 0 To 3
 
-                If System.IO.File.Exists(My_Application.v_APPDIR & exeler(i)) Then
-                    System.IO.File.Move(My_Application.v_APPDIR & exeler(i), My_Application.v_APPDIR & Modul.ReadTag(36994) & exeler(i))
+                If System.IO.File.Exists(UygulamaYolu & exeler(i)) Then
+                    System.IO.File.Move(UygulamaYolu & exeler(i), UygulamaYolu & StringPool.GetString(36994) & exeler(i))
 
                 End If
             Next
 
-            If System.IO.File.Exists(My_Application.v_APPDIR & Modul.ReadTag(36997)) And Not System.IO.File.Exists(My_Application.v_APPDIR & Modul.ReadTag(37022)) Then
+            If System.IO.File.Exists(UygulamaYolu & StringPool.GetString(36997)) And Not System.IO.File.Exists(UygulamaYolu & StringPool.GetString(37022)) Then
 
-                System.IO.File.Copy(My_Application.v_APPDIR & Modul.ReadTag(36997), My_Application.v_APPDIR & Modul.ReadTag(37022))
+                System.IO.File.Copy(UygulamaYolu & StringPool.GetString(36997), UygulamaYolu & StringPool.GetString(37022))
 
             End If
 
             For i As Integer = 0 To 3
-                komut.DownloadFile(srvAdres & exeler(i) & Modul.ReadTag(37049), My_Application.v_APPDIR & exeler(i))
+                komut.DownloadFile(srvAdres & exeler(i) & StringPool.GetString(37049), UygulamaYolu & exeler(i))
 
             Next
             komut.Dispose()
@@ -117,7 +143,7 @@ Partial Public Class FrmMain
 
 
         Catch ex As Exception
-            Win.EndProc()
+            ResetCursor()
             BtGuncelle.Invoke(Sub() BtGuncelle.Enabled = True)
 
 
@@ -132,11 +158,11 @@ Partial Public Class FrmMain
             End If
 
             Dim st As New StackTrace(ex, True)
-            errsb.AppendLine(Modul.ReadTag(22289) & st.GetFrame(0).GetFileLineNumber().ToString)
+            errsb.AppendLine(StringPool.GetString(22289) & st.GetFrame(0).GetFileLineNumber().ToString)
 
             errsb.AppendLine(ex.StackTrace)
 
-            Win.WriteToEventLog(errsb.ToString, Modul.ReadTag(26359))
+            ShowMessage(errsb.ToString, "Hata")
 
         End Try
 
@@ -144,41 +170,41 @@ Partial Public Class FrmMain
 
     Private Sub CbAlternatif_CheckedChanged(sender As Object, e As EventArgs) Handles CbAlternatif.CheckedChanged
         If CbAlternatif.Checked Then
-            My_Application.v_Setting.Yaz(Modul.ReadTag(755), Modul.ReadTag(762))
+            Ayar.Yaz(StringPool.GetString(755), StringPool.GetString(762))
 
         Else
-            My_Application.v_Setting.Yaz(Modul.ReadTag(755), Modul.ReadTag(37058))
+            Ayar.Yaz(StringPool.GetString(755), StringPool.GetString(37058))
         End If
     End Sub
 
     Private Sub BtHKaydet_Click(sender As Object, e As EventArgs) Handles BtHKaydet.Click
 
-        Win.ClearProc()
+        ResetCursor()
 
 
-        If My_Application.v_ServerIP = "" Or My_Application.v_Sifre = "" Or My_Application.v_DBName = "" Then
+        If Deger1 = "" Or Deger4 = "" Or Deger2 = "" Then
 
-            Win.WriteToEventLog(Modul.ReadTag(30780), Modul.ReadTag(30827))
+            ShowMessage(StringPool.GetString(30780), "Hata")
             Exit Sub
         End If
         Try
-            Win.ExProc(Nothing)
+            ShowWaitCursor(Nothing)
 
             Dim conn As New SqlClient.SqlConnection
             Dim comm As New SqlCommand
 
-            conn.ConnectionString = Modul.ReadTag(821) & My_Application.v_ServerIP & Modul.ReadTag(846) & My_Application.v_DBName & Modul.ReadTag(881) & My_Application.v_Sifre & Modul.ReadTag(900) & My_Application.v_KulAdi & Modul.ReadTag(921) & My_Application.v_SunFirmaID & Modul.ReadTag(958)
+            conn.ConnectionString = StringPool.GetString(821) & Deger1 & StringPool.GetString(846) & Deger2 & StringPool.GetString(881) & Deger4 & StringPool.GetString(900) & Deger3 & StringPool.GetString(921) & EbServerIPAdress & StringPool.GetString(958)
             conn.Open()
 
             comm.Connection = conn
             comm.CommandTimeout = 3600
 
-            My_Application.sbGlobal.Clear()
-            My_Application.sbGlobal.AppendLine(Modul.ReadTag(961))
-            My_Application.sbGlobal.AppendLine(Modul.ReadTag(990) & My_Application.v_DBName & Modul.ReadTag(1001))
-            My_Application.sbGlobal.AppendLine(Modul.ReadTag(37061))
+            SqlStr.Clear()
+            SqlStr.AppendLine(StringPool.GetString(961))
+            SqlStr.AppendLine(StringPool.GetString(990) & Deger2 & StringPool.GetString(1001))
+            SqlStr.AppendLine(StringPool.GetString(37061))
 
-            comm.CommandText = My_Application.sbGlobal.ToString
+            comm.CommandText = SqlStr.ToString
 
             Dim res As Integer = comm.ExecuteNonQuery()
 
@@ -186,20 +212,20 @@ Partial Public Class FrmMain
 
             Dim bulkcopy As New SqlBulkCopy(conn)
             bulkcopy.BulkCopyTimeout = 3600
-            bulkcopy.DestinationTableName = Modul.ReadTag(37114)
-            Dim acolm = bulkcopy.ColumnMappings.Add(Modul.ReadTag(29870), Modul.ReadTag(29870))
-            bulkcopy.WriteToServer(dtAlternatif)
+            bulkcopy.DestinationTableName = StringPool.GetString(37114)
+            Dim acolm = bulkcopy.ColumnMappings.Add(StringPool.GetString(29870), StringPool.GetString(29870))
+            bulkcopy.WriteToServer(dtHaricler)
 
             bulkcopy.Close()
             comm.Dispose()
             conn.Dispose()
 
-            Win.EndProc()
+            ResetCursor()
 
             Return
 
         Catch ex As Exception
-            Win.EndProc()
+            ResetCursor()
 
             Dim errsb As StringBuilder = New StringBuilder("")
             errsb.Clear()
@@ -211,11 +237,11 @@ Partial Public Class FrmMain
             End If
 
             Dim st As New StackTrace(ex, True)
-            errsb.AppendLine(Modul.ReadTag(22289) & st.GetFrame(0).GetFileLineNumber().ToString)
+            errsb.AppendLine(StringPool.GetString(22289) & st.GetFrame(0).GetFileLineNumber().ToString)
 
             errsb.AppendLine(ex.StackTrace)
 
-            Win.WriteToEventLog(errsb.ToString, Modul.ReadTag(26359))
+            ShowMessage(errsb.ToString, "Hata")
         End Try
 
     End Sub

@@ -10,7 +10,7 @@ Partial Public Class FrmMain
     ''' Created but not started here. A Thread can be started only once, so running the check again
     ''' needs a new Thread instance.
     ''' </summary>
-    Dim kontrolTh As New Thread(AddressOf srKontrol)
+    Dim kontrolTh As New Thread(AddressOf GuncelleIsThread)
     ''' <summary>
     ''' A separate table instance, not the one held by the DsEB component.
     ''' </summary>
@@ -24,6 +24,8 @@ Partial Public Class FrmMain
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' The exclusions grid edits this table, which the exclusions tab's Kaydet writes.
+        DgvH.DataSource = dtHaricler
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -5,11 +5,39 @@ Module ModGenel
     Public Deger2 As String
     Public Deger3 As String
     Public Deger4 As String
-    Public UygulamaYolu As String = AppDomain.CurrentDomain.BaseDirectory
+    ' Deger1..Deger4 are the SQL Server name, database, user and password that LoadSettings reads;
+    ' these are the extra connection options, and EbFid the company id the refresh deletes by.
+    Public EbServerIPAdress As String = ""
+    Public EbFid As String
+    ' Ends with a separator, since file names are joined to it (under mono-service it has none).
+    Public UygulamaYolu As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
     Public DosyaYolu As String = UygulamaYolu & (StringPool.GetString(36997))
 
     Public Ayar As E_MukellefKontrol.Ayarlar = New E_MukellefKontrol.Ayarlar
     Public MesajMetni As New Text.StringBuilder("")
+    ''' <summary>
+    ''' The one builder every SQL batch is written into; each batch clears it first.
+    ''' </summary>
+    Public SqlStr As New Text.StringBuilder("")
+
+    ' Settings keys. Where another file reads the same setting under a literal or pool key, that key.
+    Public Const Pkey As String = "LisansAnahtari"
+    Public Const Psunucu As String = "DBSunucu"
+    Public Const Pvt As String = "DBKullanici"
+    Public Const Pp As String = "DBPass"
+    Public Const PSvt As String = "DBVeriAdi"
+    Public Const Pdis As String = "1036"
+    Public Const PwsUser As String = "1035"
+    Public Const PwsPass As String = "1037"
+    Public Const PenAz As String = "1008"
+    Public Const PBaslama As String = "TarihOnceki"
+    Public Const Pfr As String = "AktifKullanicilar"
+    Public ReadOnly Psure As String = StringPool.GetString(547)
+    Public ReadOnly Psaat As String = StringPool.GetString(534)
+    ''' <summary>
+    ''' Set once a trial or the taxpayer list has expired; nothing sets it back.
+    ''' </summary>
+    Public Kilitli As Boolean = False
 
     Public FormModu As Boolean = False
     ''' <summary>
@@ -30,7 +58,10 @@ Module ModGenel
             Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
             ' UserInteractive is false under the service control manager. So the same executable
             ' opens the window for a user and runs the service otherwise.
-            If Environment.UserInteractive() Then
+            ' Mono never reports UserInteractive; there the window opens in the first AppDomain, while
+            ' mono-service runs Main in a second one.
+            LoadSettings()
+            If Environment.UserInteractive() OrElse (Type.GetType("Mono.Runtime") IsNot Nothing AndAlso AppDomain.CurrentDomain.IsDefaultAppDomain()) Then
                 FormModu = True
                 Windows.Forms.Application.Run(New E_MukellefKontrol.FrmMain)
             Else

@@ -12,13 +12,13 @@ Module AppUtilities
     Public Sub ShowMessage(mesaj As String, tip As String)
         Select Case tip
             Case "Bilgi"
-                If GlobalVariables.HataBoxGoster Then
+                If FormModu Then
                     MsgBox(mesaj, MsgBoxStyle.Information, "Drabevo Bilgi")
                 Else
                     ClsEbFonk.HataLog(mesaj)
                 End If
             Case "Hata"
-                If GlobalVariables.HataBoxGoster Then
+                If FormModu Then
                     MsgBox(mesaj, MsgBoxStyle.Critical, "Drabevo Hata")
                 Else
                     ClsEbFonk.HataLog(mesaj)
@@ -29,7 +29,7 @@ Module AppUtilities
 
         Dim Result As String = ""
         For i As Integer = 0 To Text.Length - 1
-            Result &= Format(Asc(Mid(Text, i + 1, 1)), "0")
+            Result &= Format(Asc(Mid(Text, i + 1, 1)), "000")
         Next
 
         Return Result
@@ -50,10 +50,11 @@ Module AppUtilities
         System.Windows.Forms.Cursor.Current() = Cursors.Default
     End Sub
     Public Sub LoadSettings()
-        GlobalVariables.eb = GlobalVariables.ConnectionStringDecrypt.Oku("DBSunucu")
-        GlobalVariables.EBVeriTabani = GlobalVariables.ConnectionStringDecrypt.Oku("DBKullanici")
-        GlobalVariables.EBPass = DecodeChars(GlobalVariables.ConnectionStringDecrypt.Oku("DBPass"))
-        GlobalVariables.EBVeriAdi = GlobalVariables.ConnectionStringDecrypt.Oku("DBVeriAdi")
+        Deger1 = Ayar.Oku("DBSunucu")
+        Deger3 = Ayar.Oku("DBKullanici")
+        Deger4 = DecodeChars(Ayar.Oku("DBPass"))
+        Deger2 = Ayar.Oku("DBVeriAdi")
+        EbFid = Ayar.Oku("EbFid")
     End Sub
     Public Function CheckLicense() As Boolean
         CheckLicense = False
@@ -61,8 +62,8 @@ Module AppUtilities
             Dim lCariAdi As String = ""
             Dim lLisansAnahtari As String = ""
 
-            lCariAdi = GlobalVariables.ConnectionStringDecrypt.Oku("CariAdi")
-            lLisansAnahtari = GlobalVariables.ConnectionStringDecrypt.Oku("LisansAnahtari")
+            lCariAdi = Ayar.Oku("CariAdi")
+            lLisansAnahtari = Ayar.Oku("LisansAnahtari")
 
             If lCariAdi.Trim = "" Then
                 ShowMessage("Cari adı Ayarlar Dosyasında Olmalı", "Hata")
@@ -93,7 +94,7 @@ Module AppUtilities
 
             ServicePointManager.Expect100Continue = False
 
-            Dim lisansClient As New wsLisans.LisansKontrolClient(GlobalVariables.Paketkodu, GlobalVariables.Key)
+            Dim lisansClient As New wsLisans.LisansKontrolClient(SabitMetin1, SabitMetin2)
             Dim gelenX As String = lisansClient.E_MukellefKontrol(lCariAdi, gelenAnahtar, lLisansAnahtari)
             Dim Altimi = DecodeChars(gelenX)
 
@@ -112,81 +113,81 @@ Module AppUtilities
             Return False
         End Try
         If CheckLicense Then
-            GlobalVariables.ConnectionStringDecrypt.Yaz("CariAdi", EncodeChars(GlobalVariables.ConnectionStringDecrypt.Oku("CariAdi")))
-            GlobalVariables.ConnectionStringDecrypt.Yaz("LisansAnahtari", GlobalVariables.LisansAnahtari)
+            Ayar.Yaz("CariAdi", EncodeChars(Ayar.Oku("CariAdi")))
+            Ayar.Yaz("LisansAnahtari", UygulamaAnahtari)
         End If
     End Function
     Public Sub LoadCariData(ByVal EBMukellefKodu As String, ByVal Hangimukellef As String)
         Dim Sql As New SqlConnection
         Dim Komut As New SqlCommand
-        Sql.ConnectionString = "Server=" & GlobalVariables.eb & ";Persist Security Info=True;Database=" & GlobalVariables.EBVeriAdi & ";User Id=" & GlobalVariables.EBVeriTabani & ";Password=" & GlobalVariables.EBPass & ";connection timeout=120;Current Language=Turkish(Turkey)" & GlobalVariables.EBBaglantiEk & ""
+        Sql.ConnectionString = "Server=" & Deger1 & ";Persist Security Info=True;Database=" & Deger2 & ";User Id=" & Deger3 & ";Password=" & Deger4 & ";connection timeout=120;Current Language=Turkish(Turkey)" & EbServerIPAdress & ""
 
         Sql.Open()
 
         Komut.Connection = Sql
         Komut.CommandTimeout = 3600
-        GlobalVariables.Sorgular.Clear()
-        GlobalVariables.Sorgular.AppendLine("select * from (")
+        SqlStr.Clear()
+        SqlStr.AppendLine("select * from (")
 
         If EBMukellefKodu <> "" Then
-            GlobalVariables.Sorgular.AppendLine(" select * from HCARI Where Kod <>'' and " & EBMukellefKodu & " ")
+            SqlStr.AppendLine(" select * from HCARI Where Kod <>'' and " & EBMukellefKodu & " ")
         End If
 
-        GlobalVariables.Sorgular.AppendLine(" Select *,1 as tableresult ")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='GIB') as GibKullanici")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='GIB') as GibSifre")
-        GlobalVariables.Sorgular.AppendLine(" from HCARI" & " ")
-        GlobalVariables.Sorgular.AppendLine(" where Kod<>''" & " ")
-        GlobalVariables.Sorgular.AppendLine(" AND TUR='M'" & " ")
+        SqlStr.AppendLine(" Select *,1 as tableresult ")
+        SqlStr.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='GIB') as GibKullanici")
+        SqlStr.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='GIB') as GibSifre")
+        SqlStr.AppendLine(" from HCARI" & " ")
+        SqlStr.AppendLine(" where Kod<>''" & " ")
+        SqlStr.AppendLine(" AND TUR='M'" & " ")
 
-        GlobalVariables.Sorgular.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef & "")
 
-        GlobalVariables.Sorgular.AppendLine(" union all")
-        GlobalVariables.Sorgular.AppendLine(" Select *,2 as tableresult ")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EFA') as GibKullanici")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EFA') as GibSifre")
-        GlobalVariables.Sorgular.AppendLine(" from HCARI" & " ")
-        GlobalVariables.Sorgular.AppendLine(" where Kod<>''" & " ")
-        GlobalVariables.Sorgular.AppendLine(" AND TUR='M'" & " ")
-        GlobalVariables.Sorgular.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" union all")
+        SqlStr.AppendLine(" Select *,2 as tableresult ")
+        SqlStr.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EFA') as GibKullanici")
+        SqlStr.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EFA') as GibSifre")
+        SqlStr.AppendLine(" from HCARI" & " ")
+        SqlStr.AppendLine(" where Kod<>''" & " ")
+        SqlStr.AppendLine(" AND TUR='M'" & " ")
+        SqlStr.AppendLine(" " & Hangimukellef & "")
 
-        GlobalVariables.Sorgular.AppendLine(" union all")
-        GlobalVariables.Sorgular.AppendLine(" Select *,3 as tableresult ")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as GibKullanici")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as GibSifre")
-        GlobalVariables.Sorgular.AppendLine(" from HCARI" & " ")
-        GlobalVariables.Sorgular.AppendLine(" where Kod<>''" & " ")
-        GlobalVariables.Sorgular.AppendLine(" AND TUR='M'" & " ")
+        SqlStr.AppendLine(" union all")
+        SqlStr.AppendLine(" Select *,3 as tableresult ")
+        SqlStr.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as GibKullanici")
+        SqlStr.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as GibSifre")
+        SqlStr.AppendLine(" from HCARI" & " ")
+        SqlStr.AppendLine(" where Kod<>''" & " ")
+        SqlStr.AppendLine(" AND TUR='M'" & " ")
 
-        GlobalVariables.Sorgular.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef & "")
 
-        GlobalVariables.Sorgular.AppendLine(" union all")
-        GlobalVariables.Sorgular.AppendLine(" Select *,4 as tableresult ")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EUDF') as GibKullanici")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EUDF') as GibSifre")
-        GlobalVariables.Sorgular.AppendLine(" from HCARI" & " ")
-        GlobalVariables.Sorgular.AppendLine(" where Kod<>''" & " ")
-        GlobalVariables.Sorgular.AppendLine(" AND TUR='M'" & " ")
-        GlobalVariables.Sorgular.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" union all")
+        SqlStr.AppendLine(" Select *,4 as tableresult ")
+        SqlStr.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EUDF') as GibKullanici")
+        SqlStr.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EUDF') as GibSifre")
+        SqlStr.AppendLine(" from HCARI" & " ")
+        SqlStr.AppendLine(" where Kod<>''" & " ")
+        SqlStr.AppendLine(" AND TUR='M'" & " ")
+        SqlStr.AppendLine(" " & Hangimukellef & "")
 
-        GlobalVariables.Sorgular.AppendLine(" Union All")
-        GlobalVariables.Sorgular.AppendLine(" Select *,5 as tableresult ")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EBA') as GibKullanici")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EBA') as GibSifre")
-        GlobalVariables.Sorgular.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as ETGibKullanici")
-        GlobalVariables.Sorgular.AppendLine("  ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as ETGibSifre")
-        GlobalVariables.Sorgular.AppendLine(" from HCARI")
-        GlobalVariables.Sorgular.AppendLine(" Where KOD<>''")
-        GlobalVariables.Sorgular.AppendLine(" AND TUR='M'")
+        SqlStr.AppendLine(" Union All")
+        SqlStr.AppendLine(" Select *,5 as tableresult ")
+        SqlStr.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EBA') as GibKullanici")
+        SqlStr.AppendLine(" ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EBA') as GibSifre")
+        SqlStr.AppendLine(" ,(Select WebUsername from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as ETGibKullanici")
+        SqlStr.AppendLine("  ,(Select WebPassword from HBAGLANTILAR Where MukellefKodu=Kod AND Tip='EDEFTER') as ETGibSifre")
+        SqlStr.AppendLine(" from HCARI")
+        SqlStr.AppendLine(" Where KOD<>''")
+        SqlStr.AppendLine(" AND TUR='M'")
 
-        GlobalVariables.Sorgular.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef & "")
 
 
-        GlobalVariables.Sorgular.AppendLine(") as alt")
-        GlobalVariables.Sorgular.AppendLine(" order by Grup asc")
-        GlobalVariables.Sorgular.AppendLine("")
+        SqlStr.AppendLine(") as alt")
+        SqlStr.AppendLine(" order by Grup asc")
+        SqlStr.AppendLine("")
 
-        Komut.CommandText = GlobalVariables.Sorgular.ToString
+        Komut.CommandText = SqlStr.ToString
         Dim Reader As SqlDataReader = Komut.ExecuteReader
         CariData = New E_MukellefKontrol.dsEB.dtHCariDataTable
         CariData.Load(Reader)
@@ -194,6 +195,20 @@ Module AppUtilities
 
         Komut.Dispose()
         Sql.Dispose()
+    End Sub
+    ''' <summary>
+    ''' Writes the taxpayer list text that the licence service sent to GIB_EFAT.xml in the folder.
+    ''' </summary>
+    Public Sub XMLOku2(ByVal liste As StringBuilder, ByVal klasor As String)
+        File.WriteAllText(klasor & "GIB_EFAT.xml", liste.ToString, Encoding.UTF8)
+    End Sub
+    ''' <summary>
+    ''' Removes a GIB_EFAT.xml that an earlier run left in the target folder, so a run reads only
+    ''' the list it fetched itself.
+    ''' </summary>
+    Public Sub GIBEFATBak()
+        Dim eskiListe As String = Ayar.Oku("HedefDizin") & "GIB_EFAT.xml"
+        If File.Exists(eskiListe) Then File.Delete(eskiListe)
     End Sub
     Public Function CompressToBase64(unzippedString As String) As String
         Dim unzippedBytes As Byte() = Encoding.Unicode.GetBytes(unzippedString)

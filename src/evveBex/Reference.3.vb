@@ -81,7 +81,7 @@ Namespace evveBex
                     Me.codeField = value
                     ' The field is assigned before the event, so handlers that read the property
                     ' already see the new value.
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23027))
+                    Me.RaisePropertyChanged(StringPool.GetString(23027))
                 End If
             End Set
         End Property
@@ -96,7 +96,7 @@ Namespace evveBex
                 ' counts as no change, and the stored Kind stays as it was.
                 If (Me.currentDateField.Equals(value) <> true) Then
                     Me.currentDateField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(22670))
+                    Me.RaisePropertyChanged(StringPool.GetString(22670))
                 End If
             End Set
         End Property
@@ -112,7 +112,7 @@ Namespace evveBex
                 ' Nothing does not.
                 If (Object.ReferenceEquals(Me.descriptionField, value) <> true) Then
                     Me.descriptionField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23036))
+                    Me.RaisePropertyChanged(StringPool.GetString(23036))
                 End If
             End Set
         End Property
@@ -125,7 +125,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.envelopeIdField, value) <> true) Then
                     Me.envelopeIdField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(22753))
+                    Me.RaisePropertyChanged(StringPool.GetString(22753))
                 End If
             End Set
         End Property
@@ -138,7 +138,7 @@ Namespace evveBex
             Set
                 If (Me.isCancelField.Equals(value) <> true) Then
                     Me.isCancelField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23059))
+                    Me.RaisePropertyChanged(StringPool.GetString(23059))
                 End If
             End Set
         End Property
@@ -151,7 +151,7 @@ Namespace evveBex
             Set
                 If (Me.statusField.Equals(value) <> true) Then
                     Me.statusField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23076))
+                    Me.RaisePropertyChanged(StringPool.GetString(23076))
                 End If
             End Set
         End Property
@@ -166,7 +166,7 @@ Namespace evveBex
                 ' notifies no one.
                 If (Object.ReferenceEquals(Me.statusDetailField, value) <> true) Then
                     Me.statusDetailField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23089))
+                    Me.RaisePropertyChanged(StringPool.GetString(23089))
                 End If
             End Set
         End Property
@@ -255,7 +255,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.aliasField, value) <> true) Then
                     Me.aliasField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23114))
+                    Me.RaisePropertyChanged(StringPool.GetString(23114))
                 End If
             End Set
         End Property
@@ -270,7 +270,7 @@ Namespace evveBex
                     Me.codeField = value
                     ' This key is the same one the code property of DocumentStatusType passes, so
                     ' listeners get the same property name from both types.
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23027))
+                    Me.RaisePropertyChanged(StringPool.GetString(23027))
                 End If
             End Set
         End Property
@@ -285,7 +285,7 @@ Namespace evveBex
                 ' as a change. Between two dates, ticks are compared as in the plain Date case.
                 If (Me.currentDateField.Equals(value) <> true) Then
                     Me.currentDateField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(22670))
+                    Me.RaisePropertyChanged(StringPool.GetString(22670))
                 End If
             End Set
         End Property
@@ -298,7 +298,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.descriptionField, value) <> true) Then
                     Me.descriptionField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23036))
+                    Me.RaisePropertyChanged(StringPool.GetString(23036))
                 End If
             End Set
         End Property
@@ -311,7 +311,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.envelopeIdField, value) <> true) Then
                     Me.envelopeIdField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(22753))
+                    Me.RaisePropertyChanged(StringPool.GetString(22753))
                 End If
             End Set
         End Property
@@ -324,7 +324,7 @@ Namespace evveBex
             Set
                 If (Me.isCancelField.Equals(value) <> true) Then
                     Me.isCancelField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23059))
+                    Me.RaisePropertyChanged(StringPool.GetString(23059))
                 End If
             End Set
         End Property
@@ -337,7 +337,7 @@ Namespace evveBex
             Set
                 If (Me.statusField.Equals(value) <> true) Then
                     Me.statusField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23076))
+                    Me.RaisePropertyChanged(StringPool.GetString(23076))
                 End If
             End Set
         End Property
@@ -353,7 +353,7 @@ Namespace evveBex
                 ' own members.
                 If (Object.ReferenceEquals(Me.statusDetailField, value) <> true) Then
                     Me.statusDetailField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23089))
+                    Me.RaisePropertyChanged(StringPool.GetString(23089))
                 End If
             End Set
         End Property
@@ -366,7 +366,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.uuidField, value) <> true) Then
                     Me.uuidField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23125))
+                    Me.RaisePropertyChanged(StringPool.GetString(23125))
                 End If
             End Set
         End Property
@@ -420,7 +420,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.ElementIdField, value) <> true) Then
                     Me.ElementIdField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23134))
+                    Me.RaisePropertyChanged(StringPool.GetString(23134))
                 End If
             End Set
         End Property
@@ -433,7 +433,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.RespCodeField, value) <> true) Then
                     Me.RespCodeField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23153))
+                    Me.RaisePropertyChanged(StringPool.GetString(23153))
                 End If
             End Set
         End Property
@@ -446,7 +446,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.RespDescriptionField, value) <> true) Then
                     Me.RespDescriptionField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23170))
+                    Me.RaisePropertyChanged(StringPool.GetString(23170))
                 End If
             End Set
         End Property
@@ -506,7 +506,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.docInfoField, value) <> true) Then
                     Me.docInfoField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23201))
+                    Me.RaisePropertyChanged(StringPool.GetString(23201))
                 End If
             End Set
         End Property
@@ -519,7 +519,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.documentIdField, value) <> true) Then
                     Me.documentIdField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23216))
+                    Me.RaisePropertyChanged(StringPool.GetString(23216))
                 End If
             End Set
         End Property
@@ -535,7 +535,7 @@ Namespace evveBex
                 ' made.
                 If (Object.ReferenceEquals(Me.documentJSonField, value) <> true) Then
                     Me.documentJSonField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23237))
+                    Me.RaisePropertyChanged(StringPool.GetString(23237))
                 End If
             End Set
         End Property
@@ -548,7 +548,7 @@ Namespace evveBex
             Set
                 If (Object.ReferenceEquals(Me.documentUuidField, value) <> true) Then
                     Me.documentUuidField = value
-                    Me.RaisePropertyChanged(StringDecoder.Decode(23262))
+                    Me.RaisePropertyChanged(StringPool.GetString(23262))
                 End If
             End Set
         End Property

@@ -1,0 +1,78 @@
+Imports System.Linq
+
+''' <summary>
+''' One test a job, through the program's own forms, service and refresh as the program joins them.
+''' The settings file cannot be read or written here (its names are hidden strings), so each job
+''' shows the path it takes then; errors go to the log, as they do outside the window.
+''' </summary>
+Public Class IslerTests
+
+    <Fact>
+    Public Sub AnaPencere_UcSekmesiyle_Acilir()
+        Using f As New FrmMain
+            f.Show()
+            Assert.Equal({"Ana Sayfa", "Sistem ve Servis Ayarları", "Hariç Bırakılacaklar"}, f.TabControl1.TabPages.Cast(Of TabPage).Select(Function(s) s.Text).ToArray)
+            Assert.Equal(6D, f.NduSaat.Value)
+            Assert.Contains("Oluşturma : ", f.Text)
+            ' No service manager answers here, so the state labels keep their defaults.
+            Assert.Equal("Güncelleniyor...", f.LbDurum.Text)
+            Assert.Equal("Başlat", f.btSrvIslem.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Kaydet_Yazilamayinca_HatayiBildirir()
+        Using f As New FrmMain
+            f.Show()
+            f.TabControl1.SelectedIndex = 1
+            f.TxtSif.Text = "ab"
+            Assert.Contains("Zaman: ", YeniLog(Sub() f.BtKaydet.PerformClick()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ServisDugmesi_LisansYokken_Reddeder()
+        Using f As New FrmMain
+            f.Show()
+            f.TxtLsKey.Text = ""
+            Dim log As String = YeniLog(Sub() f.btSrvIslem.PerformClick())
+            Assert.Contains("Cari adı Ayarlar Dosyasında Olmalı", log)
+            Assert.True(f.btSrvIslem.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SimdiYenile_AnahtarYokVeyaUyusmazsa_Baslamaz()
+        Using f As New FrmMain
+            f.Show()
+            For Each anahtar As String In {"", "BASKA"}
+                f.TxtLsKey.Text = anahtar
+                f.BtMukellefIndir.PerformClick()
+                Assert.Null(GetType(FrmMain).GetField("IsThread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Servis_SaatYokkenNedeniniYazar_DuruncaZamanlayiciKapanir()
+        Dim servis As New SrvEMK
+        Assert.Contains("Interval", YeniLog(Sub() Cagir(servis, "OnStart", New Object() {New String() {}})))
+        YenilemeZamanlayici.Enabled = True
+        Cagir(servis, "OnStop")
+        Assert.False(YenilemeZamanlayici.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Yenileme_AdimBasarisizOlunca_GunlugeYazar()
+        Assert.Contains("Bir Hata Meydana Geldi.", YeniLog(Sub() ClsEbFonk.E_MukullefYenile()))
+    End Sub
+
+    <Fact>
+    Public Sub CariGuncelle_SunucuYokken_HataKullaniciyaUlasir_PencereAcikKalir()
+        Using f As New FrmChGuncelle
+            f.Show()
+            Assert.Contains("Zaman: ", YeniLog(Sub() f.btGuncelle.PerformClick()))
+            Assert.True(f.Visible)
+        End Using
+    End Sub
+End Class
