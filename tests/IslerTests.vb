@@ -42,6 +42,23 @@ Public Class IslerTests
     End Sub
 
     <Fact>
+    Public Sub ServisDugmesi_DenemeAnahtariylaDosyaYokken_Kilitler()
+        Using f As New FrmMain
+            f.Show()
+            f.TxtLsKey.Text = "ANA_LISANS_ANAHTARI"
+            File.Delete(DosyaYolu)
+            ' The lock message is modal; its own message loop runs this timer, which closes it.
+            Dim kapat As New Timer With {.Interval = 300}
+            AddHandler kapat.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(k) k IsNot f).ToList.ForEach(Sub(k) k.Close())
+            kapat.Start()
+            f.btSrvIslem.PerformClick()
+            kapat.Dispose()
+            Assert.True(Kilitli)
+            Kilitli = False
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SimdiYenile_AnahtarYokVeyaUyusmazsa_Baslamaz()
         Using f As New FrmMain
             f.Show()
