@@ -54,22 +54,16 @@ Public Class dsEB
             MyBase.New(builder)
         End Sub
 
-        Public Property NR As Integer
+        Public ReadOnly Property NR As Integer
             Get
                 Return CInt(Me("NR"))
             End Get
-            Set(ByVal value As Integer)
-                Me("NR") = value
-            End Set
         End Property
 
-        Public Property DBNAME As String
+        Public ReadOnly Property DBNAME As String
             Get
                 Return CStr(Me("DBNAME"))
             End Get
-            Set(ByVal value As String)
-                Me("DBNAME") = value
-            End Set
         End Property
     End Class
 
