@@ -785,7 +785,7 @@ Public Class ClsEbFonk
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     ' If this bulk copy fails, rows are retried one at a time. Any error in that
-                    ' retry is swallowed without logging, and the remaining rows are dropped.
+                    ' retry is logged, and the remaining rows are dropped.
                     Try
                         BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
                         Dim E_CM12 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
@@ -817,6 +817,7 @@ Public Class ClsEbFonk
                                 End If
                             Next
                         Catch ex2 As Exception
+                            HataLog(ex2.Message)
                         End Try
                     End Try
 
@@ -873,6 +874,7 @@ Public Class ClsEbFonk
                                 End If
                             Next
                         Catch ex2 As Exception
+                            HataLog(ex2.Message)
                         End Try
                     End Try
                     BulkCopie.Close()

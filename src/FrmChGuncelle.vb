@@ -2,11 +2,11 @@ Imports System.Data
 Imports System.Data.SqlClient
 Public Class FrmChGuncelle
     Private Sub btGuncelle_Click(sender As Object, e As EventArgs) Handles btGuncelle.Click
+        Dim sqlbgl As New SqlConnection
+        Dim sqlstr As New SqlCommand
         Try
             LoadSettings()
             ShowWaitCursor()
-            Dim sqlbgl As New SqlConnection
-            Dim sqlstr As New SqlCommand
             sqlbgl.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";uid='" & Deger3 & "';pwd='" & Deger4 & "';Application Name='" & My.Application.Info.AssemblyName & "'"
             sqlbgl.Open()
             sqlstr.Connection = sqlbgl
@@ -61,6 +61,8 @@ Public Class FrmChGuncelle
             ' The dialog closes only after a successful update; on an error it stays open.
             Close()
         Catch ex As Exception
+            sqlstr.Dispose()
+            sqlbgl.Dispose()
             ResetCursor()
             ShowMessage(ex.Message, "Hata")
         End Try

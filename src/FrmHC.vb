@@ -19,17 +19,18 @@ Public Class FrmHC
             FrmChGuncelle.lbFrmNr.Text = Me.lbFrmNr.Text
             ' Cell indexes follow the designer column order (1 KOD, 2 UNVAN … 10 DURUM);
             ' reordering or inserting a column shifts every value below.
-            FrmChGuncelle.lbHata.Text = dgvHC.Rows(intIndex).Cells(10).Value
-            FrmChGuncelle.lbChKod.Text = dgvHC.Rows(intIndex).Cells(1).Value
-            FrmChGuncelle.txtChUnvan.Text = dgvHC.Rows(intIndex).Cells(2).Value
+            ' Each value is joined to "", so an empty database value (DBNull) is copied as empty text.
+            FrmChGuncelle.lbHata.Text = dgvHC.Rows(intIndex).Cells(10).Value & ""
+            FrmChGuncelle.lbChKod.Text = dgvHC.Rows(intIndex).Cells(1).Value & ""
+            FrmChGuncelle.txtChUnvan.Text = dgvHC.Rows(intIndex).Cells(2).Value & ""
             ' Only the exact text SAHIS checks the box; any other value clears it.
-            If dgvHC.Rows(intIndex).Cells(3).Value = "SAHIS" Then FrmChGuncelle.cbSahis.Checked = True Else FrmChGuncelle.cbSahis.Checked = False
-            FrmChGuncelle.txtVKN.Text = dgvHC.Rows(intIndex).Cells(4).Value
-            FrmChGuncelle.txtTCKNO.Text = dgvHC.Rows(intIndex).Cells(5).Value
-            FrmChGuncelle.txtAdi.Text = dgvHC.Rows(intIndex).Cells(6).Value
-            FrmChGuncelle.txtSoyadi.Text = dgvHC.Rows(intIndex).Cells(7).Value
-            FrmChGuncelle.txtUlkeKodu.Text = dgvHC.Rows(intIndex).Cells(8).Value
-            FrmChGuncelle.txtUlke.Text = dgvHC.Rows(intIndex).Cells(9).Value
+            If dgvHC.Rows(intIndex).Cells(3).Value & "" = "SAHIS" Then FrmChGuncelle.cbSahis.Checked = True Else FrmChGuncelle.cbSahis.Checked = False
+            FrmChGuncelle.txtVKN.Text = dgvHC.Rows(intIndex).Cells(4).Value & ""
+            FrmChGuncelle.txtTCKNO.Text = dgvHC.Rows(intIndex).Cells(5).Value & ""
+            FrmChGuncelle.txtAdi.Text = dgvHC.Rows(intIndex).Cells(6).Value & ""
+            FrmChGuncelle.txtSoyadi.Text = dgvHC.Rows(intIndex).Cells(7).Value & ""
+            FrmChGuncelle.txtUlkeKodu.Text = dgvHC.Rows(intIndex).Cells(8).Value & ""
+            FrmChGuncelle.txtUlke.Text = dgvHC.Rows(intIndex).Cells(9).Value & ""
 
             Dim diagR As DialogResult = FrmChGuncelle.ShowDialog(Me)
             ' The list is reloaded whatever the dialog returns, using the database and company

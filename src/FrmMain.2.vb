@@ -140,7 +140,7 @@ Partial Public Class FrmMain
     End Sub
     Sub WinSrvDurum()
         ' These defaults stay on screen when an early exit or the catch below skips the status
-        ' checks.
+        ' checks; the catch, where no service is found, offers to install it.
         LbDurum.Text = "Güncelleniyor..."
         LbDurum.ForeColor = Color.DarkCyan
 
@@ -225,9 +225,11 @@ Partial Public Class FrmMain
                 btSrvIslem.Enabled = False
                 BtServisiKaldir.Visible = False
             End If
+            sController.Dispose()
 
         Catch ex As Exception
             'Hata Aldıysak zaten kurulu değildir.
+            btSrvIslem.Text = "Servisi Kur ve Çalıştır"
         End Try
 
     End Sub

@@ -67,8 +67,8 @@ Partial Public Class FrmMain
         ' the installer registers.
         Dim Scntrl As ServiceController = New ServiceController(installer.ServiceInstaller1.ServiceName)
         btSrvIslem.Enabled = False
-        ' The action comes from the button's current caption, so these literals must match the
-        ' captions exactly. Any other caption falls through and only re-enables the button.
+        ' The action comes from the button's current caption, so these literals are the captions
+        ' WinSrvDurum sets. Any other caption falls through and only re-enables the button.
         Select Case btSrvIslem.Text
             Case "Servisi Kur ve Çalıştır"
                 Try
@@ -84,19 +84,20 @@ Partial Public Class FrmMain
                     End Try
                     ShowMessage(ex.Message, "Hata")
                 End Try
-            Case "Servisi Başlat"
+            Case "Başlat"
                 Try
                     Scntrl.Start()
                 Catch ex As Exception
                     ShowMessage(ex.Message, "Hata")
                 End Try
-            Case "Servisi Durdur"
+            Case "Durdur"
                 Try
                     Scntrl.[Stop]()
                 Catch ex As Exception
                     ShowMessage(ex.Message, "Hata")
                 End Try
         End Select
+        Scntrl.Dispose()
         btSrvIslem.Enabled = True
         MecburiGuncelleme()
     End Sub
@@ -116,6 +117,7 @@ Partial Public Class FrmMain
                 myAssemblyInstaller.Rollback(myReturnValues)
             Catch exept As Exception
             End Try
+            ShowMessage(ex.Message, "Hata")
         End Try
         BtServisiKaldir.Enabled = True
         MecburiGuncelleme()

@@ -10,6 +10,8 @@ Partial Public Class FrmMain
         ' Clicks in any other column do nothing, even before the trial check.
         If Not (e.ColumnIndex = 7 Or e.ColumnIndex = 8) Then Exit Sub
         Dim rowIndex As Int32 = e.RowIndex
+        Dim conn As New SqlClient.SqlConnection
+        Dim cmd As New SqlClient.SqlCommand
         Try
             ShowWaitCursor(Nothing)
             ' The 30-day limit applies only when the key box holds exactly this literal. Any other
@@ -53,8 +55,6 @@ Partial Public Class FrmMain
             Dim smtuVar As Boolean = False
 
             ShowWaitCursor()
-            Dim conn As New SqlClient.SqlConnection
-            Dim cmd As New SqlClient.SqlCommand
             conn.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";Persist Security Info=True;User ID=" & Deger3 & ";Password=" & Deger4 & StringPool.GetString(921) & EbServerIPAdress & StringPool.GetString(958)
             conn.Open()
             cmd.Connection = conn
@@ -228,6 +228,8 @@ Partial Public Class FrmMain
         Catch ex As Exception
             ' Every failure closes the progress display, including database errors and cast errors
             ' from the row's cells.
+            cmd.Dispose()
+            conn.Dispose()
             ResetCursor()
             Dim oSystemMessage As New System.Text.StringBuilder("")
             oSystemMessage.Clear()

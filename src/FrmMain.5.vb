@@ -21,10 +21,11 @@ Partial Public Class FrmMain
     ''' shows it in the grid. An error reaches the user.
     ''' </summary>
     Private Sub Yenile()
+        Dim conn As New SqlConnection
+        Dim comm As New SqlCommand("SELECT NR, NAME, ACCEPTEINV, USEEARCHIVE, USEEDESPATCH, DB_NAME() AS DBNAME FROM L_CAPIFIRM ORDER BY NR", conn)
         Try
             ShowWaitCursor()
-            Dim conn As New SqlConnection("Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";User ID=" & Deger3 & ";Password=" & Deger4 & ";" & EbServerIPAdress)
-            Dim comm As New SqlCommand("SELECT NR, NAME, ACCEPTEINV, USEEARCHIVE, USEEDESPATCH, DB_NAME() AS DBNAME FROM L_CAPIFIRM ORDER BY NR", conn)
+            conn.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";User ID=" & Deger3 & ";Password=" & Deger4 & ";" & EbServerIPAdress
             conn.Open()
             dtFirmaLst.Clear()
             dtFirmaLst.Load(comm.ExecuteReader)
@@ -37,6 +38,8 @@ Partial Public Class FrmMain
             GgvFirmalar.DataSource = dtFirmaLst
             ResetCursor()
         Catch ex As Exception
+            comm.Dispose()
+            conn.Dispose()
             ResetCursor()
             ShowMessage(ex.Message, "Hata")
         End Try
@@ -59,8 +62,9 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub NduSaat_ValueChanged(sender As Object, e As EventArgs) Handles NduSaat.ValueChanged
-
-
+        ' A value typed or stepped with the keys is saved as a click saves it; the designer's default,
+        ' set before the box exists, is not, so it cannot overwrite the stored hours.
+        If NduSaat.Created Then NduSaat_Click(sender, e)
     End Sub
 
     Private Sub NduSaat_Click(sender As Object, e As EventArgs) Handles NduSaat.Click
@@ -91,11 +95,14 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub thread4()
+        ' The program files this run moved aside; a failed download puts them back.
+        Dim tasinan As New List(Of String)
+        Dim komut As New Net.WebClient
         Try
 
             ShowWaitCursor(Nothing)
 
-            If btSrvIslem.Text = StringPool.GetString(30579) Then
+            If btSrvIslem.Invoke(Function() btSrvIslem.Text) = StringPool.GetString(30579) Then
                 btSrvIslem.Invoke(Sub() btSrvIslem_Click(btSrvIslem, EventArgs.Empty))
             End If
             BtGuncelle.Invoke(Sub() BtGuncelle.Enabled = False)
@@ -106,8 +113,6 @@ Partial Public Class FrmMain
             exeler(1) = StringPool.GetString(36865)
             exeler(2) = StringPool.GetString(36908)
             exeler(3) = StringPool.GetString(36951)
-
-            Dim komut As New Net.WebClient
 
             For i As Integer = 0 To 3
 
@@ -120,6 +125,7 @@ Partial Public Class FrmMain
 
                 If System.IO.File.Exists(UygulamaYolu & exeler(i)) Then
                     System.IO.File.Move(UygulamaYolu & exeler(i), UygulamaYolu & StringPool.GetString(36994) & exeler(i))
+                    tasinan.Add(exeler(i))
 
                 End If
             Next
@@ -135,6 +141,7 @@ Partial Public Class FrmMain
 
             Next
             komut.Dispose()
+            tasinan.Clear()
 
 
             BtGuncelle.Invoke(Sub() BtGuncelle.Enabled = True)
@@ -143,6 +150,15 @@ Partial Public Class FrmMain
 
 
         Catch ex As Exception
+            komut.Dispose()
+            ' A failed restore is ignored so the user still sees the error that stopped the update.
+            Try
+                For Each exe As String In tasinan
+                    If System.IO.File.Exists(UygulamaYolu & exe) Then System.IO.File.Delete(UygulamaYolu & exe)
+                    System.IO.File.Move(UygulamaYolu & StringPool.GetString(36994) & exe, UygulamaYolu & exe)
+                Next
+            Catch exept As Exception
+            End Try
             ResetCursor()
             BtGuncelle.Invoke(Sub() BtGuncelle.Enabled = True)
 
@@ -187,11 +203,10 @@ Partial Public Class FrmMain
             ShowMessage(StringPool.GetString(30780), "Hata")
             Exit Sub
         End If
+        Dim conn As New SqlClient.SqlConnection
+        Dim comm As New SqlCommand
         Try
             ShowWaitCursor(Nothing)
-
-            Dim conn As New SqlClient.SqlConnection
-            Dim comm As New SqlCommand
 
             conn.ConnectionString = StringPool.GetString(821) & Deger1 & StringPool.GetString(846) & Deger2 & StringPool.GetString(881) & Deger4 & StringPool.GetString(900) & Deger3 & StringPool.GetString(921) & EbServerIPAdress & StringPool.GetString(958)
             conn.Open()
@@ -225,6 +240,8 @@ Partial Public Class FrmMain
             Return
 
         Catch ex As Exception
+            comm.Dispose()
+            conn.Dispose()
             ResetCursor()
 
             Dim errsb As StringBuilder = New StringBuilder("")

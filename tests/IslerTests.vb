@@ -14,9 +14,12 @@ Public Class IslerTests
             Assert.Equal({"Ana Sayfa", "Sistem ve Servis Ayarları", "Hariç Bırakılacaklar"}, f.TabControl1.TabPages.Cast(Of TabPage).Select(Function(s) s.Text).ToArray)
             Assert.Equal(6D, f.NduSaat.Value)
             Assert.Contains("Oluşturma : ", f.Text)
-            ' No service manager answers here, so the state labels keep their defaults.
+            ' No service manager answers here, so no service is found and the button offers to install it.
             Assert.Equal("Güncelleniyor...", f.LbDurum.Text)
-            Assert.Equal("Başlat", f.btSrvIslem.Text)
+            Assert.Equal("Servisi Kur ve Çalıştır", f.btSrvIslem.Text)
+            ' An hour stepped with the keys is saved as a click saves it: the settings file cannot be
+            ' written here, so the save shows by its failure.
+            Assert.ThrowsAny(Of Exception)(Sub() f.NduSaat.UpButton())
         End Using
     End Sub
 
@@ -71,6 +74,24 @@ Public Class IslerTests
     End Sub
 
     <Fact>
+    Public Sub Guncelleme_IndirmeBasarisizOlunca_EskiProgramDosyalariGeriGelir()
+        ' The four program files are named by hidden strings, here their ids.
+        Dim exeler() As String = {"36808", "36865", "36908", "36951"}
+        For Each exe As String In exeler
+            File.WriteAllText(UygulamaYolu & exe, "eski " & exe)
+        Next
+        Using f As New FrmMain
+            f.Show()
+            ' No update server answers here, so the first download fails.
+            Assert.Contains("Zaman: ", YeniLog(Sub() Cagir(f, "thread4")))
+        End Using
+        For Each exe As String In exeler
+            Assert.Equal("eski " & exe, File.ReadAllText(UygulamaYolu & exe))
+            File.Delete(UygulamaYolu & exe)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Servis_SaatYokkenNedeniniYazar_DuruncaZamanlayiciKapanir()
         Dim servis As New SrvEMK
         Assert.Contains("Interval", YeniLog(Sub() Cagir(servis, "OnStart", New Object() {New String() {}})))
@@ -82,6 +103,31 @@ Public Class IslerTests
     <Fact>
     Public Sub Yenileme_AdimBasarisizOlunca_GunlugeYazar()
         Assert.Contains("Bir Hata Meydana Geldi.", YeniLog(Sub() ClsEbFonk.E_MukullefYenile()))
+    End Sub
+
+    <Fact>
+    Public Sub CariListesi_BosHucreliSatirda_GuncellemePenceresiAcilir()
+        CariData = New dsEB.dtHCariDataTable
+        ' DURUM, the first value the dialog takes, is empty in the database.
+        CariData.Rows.Add("1", "K1", "ÜNVAN", "SAHIS", "1234567890", "", "", "", "TR", "Türkiye", DBNull.Value)
+        Dim unvan As String = Nothing
+        ' The list reloads after the dialog and finds no server here; a short timeout keeps that quick.
+        EbServerIPAdress = ";connection timeout=1"
+        Using f As New FrmHC
+            f.Show()
+            Dim kapat As New Timer With {.Interval = 300}
+            AddHandler kapat.Tick, Sub()
+                                       For Each d As FrmChGuncelle In Application.OpenForms.OfType(Of FrmChGuncelle).ToList
+                                           unvan = d.txtChUnvan.Text
+                                           d.Close()
+                                       Next
+                                   End Sub
+            kapat.Start()
+            f.mnuCariGuncelle.PerformClick()
+            kapat.Dispose()
+        End Using
+        EbServerIPAdress = ""
+        Assert.Equal("ÜNVAN", unvan)
     End Sub
 
     <Fact>
