@@ -146,7 +146,7 @@ Public Class ClsEbFonk
                     Dim CmdRegistry As New SqlCommand
                     ' The parts are joined with ";" only, so each stored value must already be a
                     ' complete "key=value" pair.
-                    SqlConn.ConnectionString = "" & EbServerIPAdress & "" & Deger1 & ";" & Deger2 & ";" & Deger3 & ";" & Deger4 & ";"
+                    SqlConn.ConnectionString = "" & SqlBaglantiEki & "" & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
 
                     SqlConn.Open()
 
@@ -159,7 +159,7 @@ Public Class ClsEbFonk
                     SqlStr.Clear()
                     ' Rows for this company id (EbFid) are removed before the reload.
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & Deger1 & "")
+                    SqlStr.AppendLine("" & SqlSunucu & "")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
@@ -171,7 +171,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & Deger1 & "")
+                    SqlStr.AppendLine("" & SqlSunucu & "")
                     ' GIB_EFAT is emptied and refilled from GIB_EFAT_TEMP in the same batch. These
                     ' statements run without a transaction, so if a later statement fails, the
                     ' earlier ones stay committed.
@@ -317,7 +317,7 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("" & Deger1 & "")
+                            SqlStr.AppendLine("" & SqlSunucu & "")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -505,7 +505,7 @@ Public Class ClsEbFonk
                 Dim SqlConn As New SqlConnection
                 Dim CmdRegistry As New SqlCommand
 
-                SqlConn.ConnectionString = "" & EbServerIPAdress & "" & Deger1 & ";" & Deger2 & ";" & Deger3 & ";" & Deger4 & ";"
+                SqlConn.ConnectionString = "" & SqlBaglantiEki & "" & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
 
                 SqlConn.Open()
 
@@ -525,7 +525,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & Deger1 & "")
+                    SqlStr.AppendLine("" & SqlSunucu & "")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
@@ -597,7 +597,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & Deger1 & "")
+                    SqlStr.AppendLine("" & SqlSunucu & "")
                     ' The same GIB_EFAT rebuild and Ceporta pruning as in the licence-service
                     ' branch.
                     SqlStr.AppendLine("DELETE FROM GIB_EFAT")
@@ -1002,7 +1002,7 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("" & Deger1 & "")
+                            SqlStr.AppendLine("" & SqlSunucu & "")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")

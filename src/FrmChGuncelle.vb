@@ -7,7 +7,7 @@ Public Class FrmChGuncelle
         Try
             LoadSettings()
             ShowWaitCursor()
-            sqlbgl.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";uid='" & Deger3 & "';pwd='" & Deger4 & "';Application Name='" & My.Application.Info.AssemblyName & "'"
+            sqlbgl.ConnectionString = "Data Source=" & SqlSunucu & ";Initial Catalog=" & SqlVeritabani & ";uid='" & SqlKullanici & "';pwd='" & SqlSifre & "';Application Name='" & My.Application.Info.AssemblyName & "'"
             sqlbgl.Open()
             sqlstr.Connection = sqlbgl
             sqlstr.CommandTimeout = 3600

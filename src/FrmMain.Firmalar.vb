@@ -55,7 +55,7 @@ Partial Public Class FrmMain
             Dim smtuVar As Boolean = False
 
             ShowWaitCursor()
-            conn.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";Persist Security Info=True;User ID=" & Deger3 & ";Password=" & Deger4 & StringPool.GetString(921) & EbServerIPAdress & StringPool.GetString(958)
+            conn.ConnectionString = "Data Source=" & SqlSunucu & ";Initial Catalog=" & SqlVeritabani & ";Persist Security Info=True;User ID=" & SqlKullanici & ";Password=" & SqlSifre & StringPool.GetString(921) & SqlBaglantiEki & StringPool.GetString(958)
             conn.Open()
             cmd.Connection = conn
             ' Each command here may run up to 3600 seconds (one hour) before timing out.
@@ -158,7 +158,7 @@ Partial Public Class FrmMain
                     sb = SqlStr.AppendLine(StringPool.GetString(3618))
                     sb = SqlStr.AppendLine(StringPool.GetString(3753))
                     sb = SqlStr.AppendLine(StringPool.GetString(3806))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34760) & Deger2 & StringPool.GetString(35206))
+                    sb = SqlStr.AppendLine(StringPool.GetString(34760) & SqlVeritabani & StringPool.GetString(35206))
                     sb = SqlStr.AppendLine(StringPool.GetString(35374))
                     sb = SqlStr.AppendLine(StringPool.GetString(1168))
 

@@ -25,7 +25,7 @@ Partial Public Class FrmMain
         Dim comm As New SqlCommand("SELECT NR, NAME, ACCEPTEINV, USEEARCHIVE, USEEDESPATCH, DB_NAME() AS DBNAME FROM L_CAPIFIRM ORDER BY NR", conn)
         Try
             ShowWaitCursor()
-            conn.ConnectionString = "Data Source=" & Deger1 & ";Initial Catalog=" & Deger2 & ";User ID=" & Deger3 & ";Password=" & Deger4 & ";" & EbServerIPAdress
+            conn.ConnectionString = "Data Source=" & SqlSunucu & ";Initial Catalog=" & SqlVeritabani & ";User ID=" & SqlKullanici & ";Password=" & SqlSifre & ";" & SqlBaglantiEki
             conn.Open()
             dtFirmaLst.Clear()
             dtFirmaLst.Load(comm.ExecuteReader)
@@ -198,7 +198,7 @@ Partial Public Class FrmMain
         ResetCursor()
 
 
-        If Deger1 = "" Or Deger4 = "" Or Deger2 = "" Then
+        If SqlSunucu = "" Or SqlSifre = "" Or SqlVeritabani = "" Then
 
             ShowMessage(StringPool.GetString(30780), "Hata")
             Exit Sub
@@ -208,7 +208,7 @@ Partial Public Class FrmMain
         Try
             ShowWaitCursor(Nothing)
 
-            conn.ConnectionString = StringPool.GetString(821) & Deger1 & StringPool.GetString(846) & Deger2 & StringPool.GetString(881) & Deger4 & StringPool.GetString(900) & Deger3 & StringPool.GetString(921) & EbServerIPAdress & StringPool.GetString(958)
+            conn.ConnectionString = StringPool.GetString(821) & SqlSunucu & StringPool.GetString(846) & SqlVeritabani & StringPool.GetString(881) & SqlSifre & StringPool.GetString(900) & SqlKullanici & StringPool.GetString(921) & SqlBaglantiEki & StringPool.GetString(958)
             conn.Open()
 
             comm.Connection = conn
@@ -216,7 +216,7 @@ Partial Public Class FrmMain
 
             SqlStr.Clear()
             SqlStr.AppendLine(StringPool.GetString(961))
-            SqlStr.AppendLine(StringPool.GetString(990) & Deger2 & StringPool.GetString(1001))
+            SqlStr.AppendLine(StringPool.GetString(990) & SqlVeritabani & StringPool.GetString(1001))
             SqlStr.AppendLine(StringPool.GetString(37061))
 
             comm.CommandText = SqlStr.ToString

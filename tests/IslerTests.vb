@@ -112,7 +112,7 @@ Public Class IslerTests
         CariData.Rows.Add("1", "K1", "ÜNVAN", "SAHIS", "1234567890", "", "", "", "TR", "Türkiye", DBNull.Value)
         Dim unvan As String = Nothing
         ' The list reloads after the dialog and finds no server here; a short timeout keeps that quick.
-        EbServerIPAdress = ";connection timeout=1"
+        SqlBaglantiEki = ";connection timeout=1"
         Using f As New FrmHC
             f.Show()
             Dim kapat As New Timer With {.Interval = 300}
@@ -126,7 +126,7 @@ Public Class IslerTests
             f.mnuCariGuncelle.PerformClick()
             kapat.Dispose()
         End Using
-        EbServerIPAdress = ""
+        SqlBaglantiEki = ""
         Assert.Equal("ÜNVAN", unvan)
     End Sub
 

@@ -1,13 +1,13 @@
 Imports E_MukellefKontrol
 Namespace Global.A
 Module ModGenel
-    Public Deger1 As String
-    Public Deger2 As String
-    Public Deger3 As String
-    Public Deger4 As String
-    ' Deger1..Deger4 are the SQL Server name, database, user and password that LoadSettings reads;
-    ' these are the extra connection options, and EbFid the company id the refresh deletes by.
-    Public EbServerIPAdress As String = ""
+    Public SqlSunucu As String
+    Public SqlVeritabani As String
+    Public SqlKullanici As String
+    Public SqlSifre As String
+    ' The SQL Server name, database, user and password above are what LoadSettings reads; below are
+    ' the extra connection options, and EbFid the company id the refresh deletes by.
+    Public SqlBaglantiEki As String = ""
     Public EbFid As String
     ' Ends with a separator, since file names are joined to it (under mono-service it has none).
     Public UygulamaYolu As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar

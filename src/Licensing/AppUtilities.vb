@@ -50,10 +50,10 @@ Module AppUtilities
         System.Windows.Forms.Cursor.Current() = Cursors.Default
     End Sub
     Public Sub LoadSettings()
-        Deger1 = Ayar.Oku("DBSunucu")
-        Deger3 = Ayar.Oku("DBKullanici")
-        Deger4 = DecodeChars(Ayar.Oku("DBPass"))
-        Deger2 = Ayar.Oku("DBVeriAdi")
+        SqlSunucu = Ayar.Oku("DBSunucu")
+        SqlKullanici = Ayar.Oku("DBKullanici")
+        SqlSifre = DecodeChars(Ayar.Oku("DBPass"))
+        SqlVeritabani = Ayar.Oku("DBVeriAdi")
         EbFid = Ayar.Oku("EbFid")
     End Sub
     Public Function CheckLicense() As Boolean
@@ -120,7 +120,7 @@ Module AppUtilities
     Public Sub LoadCariData(ByVal EBMukellefKodu As String, ByVal Hangimukellef As String)
         Dim Sql As New SqlConnection
         Dim Komut As New SqlCommand
-        Sql.ConnectionString = "Server=" & Deger1 & ";Persist Security Info=True;Database=" & Deger2 & ";User Id=" & Deger3 & ";Password=" & Deger4 & ";connection timeout=120;Current Language=Turkish(Turkey)" & EbServerIPAdress & ""
+        Sql.ConnectionString = "Server=" & SqlSunucu & ";Persist Security Info=True;Database=" & SqlVeritabani & ";User Id=" & SqlKullanici & ";Password=" & SqlSifre & ";connection timeout=120;Current Language=Turkish(Turkey)" & SqlBaglantiEki & ""
 
         Sql.Open()
 
