@@ -166,7 +166,7 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     CmdRegistry.CommandText = SqlStr.ToString
-                    Dim KayitSayisi As Integer = CmdRegistry.ExecuteNonQuery
+                    CmdRegistry.ExecuteNonQuery()
 
 
                     SqlStr.Clear()
@@ -207,7 +207,7 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("DELETE FROM GIB_EFAT WHERE document_date<(SELECT MAX(document_date) FROM Ceporta g WHERE g.vkn_tckn=GIB_EFAT.vkn_tckn AND (select SUBSTRING( g.pk_alias, 0, CHARINDEX( '@', g.pk_alias ) )) <> 'urn:mail:defaultpk') ")
                     SqlStr.AppendLine("")
                     CmdRegistry.CommandText = SqlStr.ToString
-                    Dim KayitSayisi2 As Integer = CmdRegistry.ExecuteNonQuery
+                    CmdRegistry.ExecuteNonQuery()
 
                     Dim CmdDataReader As SqlDataReader
                     ' Columns are mapped by name. document_time is not mapped, so dtGIBEFAT
@@ -215,16 +215,16 @@ Public Class ClsEbFonk
                     Using Bcp As New SqlBulkCopy(SqlConn)
                         Bcp.BulkCopyTimeout = 3600
                         Bcp.DestinationTableName = "dtGIBEFAT"
-                        Dim EM As SqlBulkCopyColumnMapping = Bcp.ColumnMappings.Add("VKN_TCKN", "VKN_TCKN")
-                        EM = Bcp.ColumnMappings.Add("pk_alias", "pk_alias")
-                        EM = Bcp.ColumnMappings.Add("pk_identifier", "pk_identifier")
-                        EM = Bcp.ColumnMappings.Add("title", "title")
-                        EM = Bcp.ColumnMappings.Add("gb_alias", "gb_alias")
-                        EM = Bcp.ColumnMappings.Add("gb_box", "gb_box")
-                        EM = Bcp.ColumnMappings.Add("alias_creation_date", "alias_creation_date")
-                        EM = Bcp.ColumnMappings.Add("first_creation_time", "first_creation_time")
-                        EM = Bcp.ColumnMappings.Add("document_date", "document_date")
-                        EM = Bcp.ColumnMappings.Add("document_type", "document_type")
+                        Bcp.ColumnMappings.Add("VKN_TCKN", "VKN_TCKN")
+                        Bcp.ColumnMappings.Add("pk_alias", "pk_alias")
+                        Bcp.ColumnMappings.Add("pk_identifier", "pk_identifier")
+                        Bcp.ColumnMappings.Add("title", "title")
+                        Bcp.ColumnMappings.Add("gb_alias", "gb_alias")
+                        Bcp.ColumnMappings.Add("gb_box", "gb_box")
+                        Bcp.ColumnMappings.Add("alias_creation_date", "alias_creation_date")
+                        Bcp.ColumnMappings.Add("first_creation_time", "first_creation_time")
+                        Bcp.ColumnMappings.Add("document_date", "document_date")
+                        Bcp.ColumnMappings.Add("document_type", "document_type")
                         Bcp.WriteToServer(ds)
                         Bcp.Close()
                     End Using
@@ -380,7 +380,7 @@ Public Class ClsEbFonk
                             ' The whole per-company rebuild runs as a single batch. If one company
                             ' fails, the loop is left, and later companies are not rebuilt in this
                             ' run.
-                            Dim KayitSayisi7 As Integer = CmdRegistry.ExecuteNonQuery
+                            CmdRegistry.ExecuteNonQuery()
 
                         Next
 
@@ -592,7 +592,7 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     CmdRegistry.CommandText = SqlStr.ToString
-                    Dim KayitSayisi6 As Integer = CmdRegistry.ExecuteNonQuery
+                    CmdRegistry.ExecuteNonQuery()
 
 
                     SqlStr.Clear()
@@ -746,52 +746,50 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     CmdRegistry.CommandText = SqlStr.ToString
-                    Dim KayitSayisi7 As Integer = CmdRegistry.ExecuteNonQuery
+                    CmdRegistry.ExecuteNonQuery()
 
 
                     Dim dTabl As New DataSet
-                    Dim BulkCopie As New SqlBulkCopy(SqlConn)
-                    dTabl = New DataSet
+                    Dim BulkCopie As SqlBulkCopy
                     ' The DOCTYPE is skipped and nothing external is resolved while the provider
                     ' file is read.
                     Dim XmlAyar As New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore, .XmlResolver = Nothing}
-                    Dim retVal As XmlReadMode
                     ' No schema is supplied, so ReadXml infers the tables and columns from the
                     ' file itself.
                     Using XmlOkuyucu As XmlReader = XmlReader.Create(ListPath, XmlAyar)
-                        retVal = dTabl.ReadXml(XmlOkuyucu)
+                        dTabl.ReadXml(XmlOkuyucu)
                     End Using
 
                     ' Each destination gets a new SqlBulkCopy, because column mappings added to
                     ' one instance would carry over to the next write.
                     BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                    Dim E_CM1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM2 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM3 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM4 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM5 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM6 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                    Dim E_CM7 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM8 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                    Dim E_CM9 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM10 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM11 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     ' If this bulk copy fails, rows are retried one at a time. Any error in that
                     ' retry is logged, and the remaining rows are dropped.
                     Try
                         BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                        Dim E_CM12 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                        Dim E_CM13 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                        Dim E_CM14 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                        Dim E_CM15 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
                         BulkCopie.WriteToServer(dTabl.Tables(""))
                     Catch ex As Exception
                         Try
@@ -811,7 +809,7 @@ Public Class ClsEbFonk
                                             SqlStr.Clear()
                                             SqlStr.AppendLine("")
                                             CmdRegistry.CommandText = SqlStr.ToString
-                                            Dim KayitSayisiA As Integer = CmdRegistry.ExecuteNonQuery
+                                            CmdRegistry.ExecuteNonQuery()
                                         End If
                                     End If
                                 End If
@@ -825,35 +823,35 @@ Public Class ClsEbFonk
                     ' row-by-row fallback.
                     dTabl = New DataSet
                     Using XmlOkuyucu As XmlReader = XmlReader.Create(ZipPath, XmlAyar)
-                        retVal = dTabl.ReadXml(XmlOkuyucu)
+                        dTabl.ReadXml(XmlOkuyucu)
                     End Using
 
                     BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                    Dim E_CM1_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM2_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM3_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM4_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM5_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM6_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                    Dim E_CM7_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM8_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                    Dim E_CM9_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM10_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                    Dim E_CM11_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
+                    BulkCopie.ColumnMappings.Add("", "")
                     BulkCopie.WriteToServer(dTabl.Tables(""))
 
                     Try
                         BulkCopie = New SqlBulkCopy(SqlConn) With {.BulkCopyTimeout = 3600, .DestinationTableName = ""}
-                        Dim E_CM12_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                        Dim E_CM13_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                        Dim E_CM14_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
-                        Dim E_CM15_1 As SqlBulkCopyColumnMapping = BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
+                        BulkCopie.ColumnMappings.Add("", "")
                         BulkCopie.WriteToServer(dTabl.Tables(""))
                     Catch ex As Exception
                         Try
@@ -868,7 +866,7 @@ Public Class ClsEbFonk
                                             SqlStr.Clear()
                                             SqlStr.AppendLine("")
                                             CmdRegistry.CommandText = SqlStr.ToString
-                                            Dim KayitSayisiB As Integer = CmdRegistry.ExecuteNonQuery
+                                            CmdRegistry.ExecuteNonQuery()
                                         End If
                                     End If
                                 End If
@@ -884,7 +882,7 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
                     SqlStr.AppendLine("")
                     CmdRegistry.CommandText = SqlStr.ToString
-                    Dim KayitSayisi8 As Integer = CmdRegistry.ExecuteNonQuery
+                    CmdRegistry.ExecuteNonQuery()
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
@@ -928,7 +926,7 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     CmdRegistry.CommandText = SqlStr.ToString
-                    Dim KayitSayisi9 As Integer = CmdRegistry.ExecuteNonQuery
+                    CmdRegistry.ExecuteNonQuery()
 
                     ' The same per-company rebuild as in the licence-service branch. The counts
                     ' are read before the DELETE in each batch.
@@ -1057,7 +1055,7 @@ Public Class ClsEbFonk
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             CmdRegistry.CommandText = SqlStr.ToString
-                            Dim KayitSayisi5 As Integer = CmdRegistry.ExecuteNonQuery
+                            CmdRegistry.ExecuteNonQuery()
                         Next
                     End If
                 End If

@@ -12,14 +12,14 @@ Public Class FrmChGuncelle
             sqlstr.Connection = sqlbgl
             sqlstr.CommandTimeout = 3600
             sqlstr.Parameters.Add("@p0", SqlDbType.VarChar) ' ChKod
-            Dim prm1 As SqlParameter = sqlstr.Parameters.Add("@p1", SqlDbType.VarChar) ' Unvan1
-            Dim prm3 As SqlParameter = sqlstr.Parameters.Add("@p2", SqlDbType.SmallInt) ' sahıs Firması
-            Dim prm4 As SqlParameter = sqlstr.Parameters.Add("@p3", SqlDbType.VarChar) ' vergi no
-            Dim prm5 As SqlParameter = sqlstr.Parameters.Add("@p4", SqlDbType.VarChar) ' tc kimlik no
-            Dim prm6 As SqlParameter = sqlstr.Parameters.Add("@p5", SqlDbType.VarChar) ' Adı
-            Dim prm7 As SqlParameter = sqlstr.Parameters.Add("@p6", SqlDbType.VarChar) ' Soyadı
-            Dim prm8 As SqlParameter = sqlstr.Parameters.Add("@p7", SqlDbType.VarChar) ' Ülke kodu
-            Dim prm9 As SqlParameter = sqlstr.Parameters.Add("@p8", SqlDbType.VarChar) ' Ülkeİsmi
+            sqlstr.Parameters.Add("@p1", SqlDbType.VarChar) ' Unvan1
+            sqlstr.Parameters.Add("@p2", SqlDbType.SmallInt) ' sahıs Firması
+            sqlstr.Parameters.Add("@p3", SqlDbType.VarChar) ' vergi no
+            sqlstr.Parameters.Add("@p4", SqlDbType.VarChar) ' tc kimlik no
+            sqlstr.Parameters.Add("@p5", SqlDbType.VarChar) ' Adı
+            sqlstr.Parameters.Add("@p6", SqlDbType.VarChar) ' Soyadı
+            sqlstr.Parameters.Add("@p7", SqlDbType.VarChar) ' Ülke kodu
+            sqlstr.Parameters.Add("@p8", SqlDbType.VarChar) ' Ülkeİsmi
             sqlstr.Parameters("@p0").Value = lbChKod.Text ' ChKod
             sqlstr.Parameters("@p1").Value = txtChUnvan.Text.Trim ' Unvan1
             If cbSahis.Checked Then ' sahıs Firması
@@ -54,7 +54,7 @@ Public Class FrmChGuncelle
             ' row with that code gets these values.
             A.ModGenel.SqlStr.AppendLine("Ulke = @p8 Where ChKodu = @p0") ' Ülke
             sqlstr.CommandText = A.ModGenel.SqlStr.ToString
-            Dim sqlsonuc As Integer = sqlstr.ExecuteNonQuery
+            sqlstr.ExecuteNonQuery()
             sqlstr.Dispose()
             sqlbgl.Dispose()
             ResetCursor()

@@ -13,8 +13,7 @@ Public Class FrmHC
     Private Sub mnuCariGuncelle_Click(sender As Object, e As EventArgs) Handles mnuCariGuncelle.Click
         Try
             If dgvHC.SelectedRows.Count <= 0 Then Exit Sub
-            Dim intIndex As Integer = 0
-            intIndex = dgvHC.SelectedRows(0).Index
+            Dim intIndex As Integer = dgvHC.SelectedRows(0).Index
             FrmChGuncelle.lbFrmVt.Text = Me.lbFrmVt.Text
             FrmChGuncelle.lbFrmNr.Text = Me.lbFrmNr.Text
             ' Cell indexes follow the designer column order (1 KOD, 2 UNVAN … 10 DURUM);
@@ -32,7 +31,7 @@ Public Class FrmHC
             FrmChGuncelle.txtUlkeKodu.Text = dgvHC.Rows(intIndex).Cells(8).Value & ""
             FrmChGuncelle.txtUlke.Text = dgvHC.Rows(intIndex).Cells(9).Value & ""
 
-            Dim diagR As DialogResult = FrmChGuncelle.ShowDialog(Me)
+            FrmChGuncelle.ShowDialog(Me)
             ' The list is reloaded whatever the dialog returns, using the database and company
             ' held in the hidden labels.
             LoadSettings()

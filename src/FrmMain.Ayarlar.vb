@@ -20,8 +20,7 @@ Partial Public Class FrmMain
         Catch ex As Exception
         End Try
 
-        Dim IsNetwork As Boolean = My.Application.IsNetworkDeployed
-        If IsNetwork = True Then
+        If My.Application.IsNetworkDeployed Then
             ' CurrentDeployment is only available when network deployed, hence the check above. The
             ' lambda is compiled only here, so FrmMain_Load runs where ApplicationDeployment is missing.
             Me.Text = Me.Text & " - Sürüm : " & (Function() System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.ToString())() & " Oluşturma : " + verisyon.ToString("dd/MM/yyyy")
@@ -49,7 +48,6 @@ Partial Public Class FrmMain
 
         End Try
 
-        Dim bExe = My.User.Name.Contains("DebugS")
 
 
 
@@ -120,7 +118,7 @@ Partial Public Class FrmMain
         Try
             ' Only rows with EN_AZ = 1 are stored, as "NR,DBNAME;" pairs, for example "3,A;7,B;".
             ' With none selected, an empty string is written over the previous list.
-            Dim fL() As dsEB.dtFirmaLstRow = dtFirmaLst.Select(CStr("EN_AZ = 1"))
+            Dim fL() As dsEB.dtFirmaLstRow = dtFirmaLst.Select("EN_AZ = 1")
             Dim s As String = ""
             For I As Integer = 0 To fL.Length - 1
                 s = s + fL(I).NR.ToString + "," + fL(I).DBNAME.ToString + ";"

@@ -63,11 +63,10 @@ Partial Public Class FrmMain
             If e.ColumnIndex = 7 Then
                 Dim islem = GgvFirmalar.Rows(rowIndex).Cells(7).Value
                 If islem = "E" Then
-                    ' SqlText is one shared builder, and sb only points at that same instance.
-                    ' Every command must clear it first, or the previous statement's text would
-                    ' run again in front of the new one.
-                    Dim sb As System.Text.StringBuilder = SqlStr.Clear
-                    sb = SqlStr.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringPool.GetString(3392))
+                    ' SqlStr is one shared builder. Every command must clear it first, or the
+                    ' previous statement's text would run again in front of the new one.
+                    SqlStr.Clear()
+                    SqlStr.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringPool.GetString(3392))
                     cmd.CommandText = SqlStr.ToString
                     Dim reader As SqlDataReader = cmd.ExecuteReader
                     If reader.Read Then
@@ -82,8 +81,8 @@ Partial Public Class FrmMain
                     ' The reader must be closed before the next command runs on this connection,
                     ' or that command fails.
                     reader.Close()
-                    sb = SqlStr.Clear
-                    sb = SqlStr.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringPool.GetString(3457))
+                    SqlStr.Clear()
+                    SqlStr.AppendLine("SELECT count( cbeMtu ) from Mtu00 where cbeMukVkn = '" & Replace(vkn, "'", "''") & "' and cbeFirNum = " & firmaNo & StringPool.GetString(3457))
                     cmd.CommandText = SqlStr.ToString
                     reader = cmd.ExecuteReader
                     If reader.Read Then
@@ -97,83 +96,83 @@ Partial Public Class FrmMain
                     End If
                     reader.Close()
 
-                    sb = SqlStr.Clear
-                    sb = SqlStr.AppendLine(StringPool.GetString(961))
-                    sb = SqlStr.AppendLine(StringPool.GetString(33449))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1247))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1314))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1385))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1444))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1501))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1564))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1627))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1676))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1731))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1792))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1845))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1914))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1983))
-                    sb = SqlStr.AppendLine(StringPool.GetString(2086))
-                    sb = SqlStr.AppendLine(StringPool.GetString(2374))
-                    sb = SqlStr.AppendLine("")
-                    sb = SqlStr.AppendLine(StringPool.GetString(2403))
-                    sb = SqlStr.AppendLine(StringPool.GetString(2530))
-                    sb = SqlStr.AppendLine("")
-                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
-                    sb = SqlStr.AppendLine("")
+                    SqlStr.Clear()
+                    SqlStr.AppendLine(StringPool.GetString(961))
+                    SqlStr.AppendLine(StringPool.GetString(33449))
+                    SqlStr.AppendLine(StringPool.GetString(1168))
+                    SqlStr.AppendLine(StringPool.GetString(1247))
+                    SqlStr.AppendLine(StringPool.GetString(1314))
+                    SqlStr.AppendLine(StringPool.GetString(1385))
+                    SqlStr.AppendLine(StringPool.GetString(1444))
+                    SqlStr.AppendLine(StringPool.GetString(1501))
+                    SqlStr.AppendLine(StringPool.GetString(1564))
+                    SqlStr.AppendLine(StringPool.GetString(1627))
+                    SqlStr.AppendLine(StringPool.GetString(1676))
+                    SqlStr.AppendLine(StringPool.GetString(1731))
+                    SqlStr.AppendLine(StringPool.GetString(1792))
+                    SqlStr.AppendLine(StringPool.GetString(1845))
+                    SqlStr.AppendLine(StringPool.GetString(1914))
+                    SqlStr.AppendLine(StringPool.GetString(1983))
+                    SqlStr.AppendLine(StringPool.GetString(2086))
+                    SqlStr.AppendLine(StringPool.GetString(2374))
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine(StringPool.GetString(2403))
+                    SqlStr.AppendLine(StringPool.GetString(2530))
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine(StringPool.GetString(1240))
+                    SqlStr.AppendLine("")
                     cmd.CommandText = SqlStr.ToString
                     ' The two counts above must be taken first, because the report text below
                     ' branches on mtuVar and smtuVar.
-                    Dim insertCount As Int32 = cmd.ExecuteNonQuery
+                    cmd.ExecuteNonQuery()
 
                     '---------------- RAPOR OLUSTUR --------------
-                    sb = SqlStr.Clear
-                    sb = SqlStr.AppendLine(StringPool.GetString(961))
+                    SqlStr.Clear()
+                    SqlStr.AppendLine(StringPool.GetString(961))
                     ' `vkn = ""` is also true when vkn is Nothing, so a missing tax number leaves
                     ' this clause out too.
                     If Not vkn = "" Then
-                        sb = SqlStr.AppendLine(StringPool.GetString(990) & Replace(vkn, "'", "''") & StringPool.GetString(1001))
+                        SqlStr.AppendLine(StringPool.GetString(990) & Replace(vkn, "'", "''") & StringPool.GetString(1001))
                     End If
-                    sb = SqlStr.AppendLine(StringPool.GetString(33621) & firmaNo & StringPool.GetString(33771))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
-                    sb = SqlStr.AppendLine(StringPool.GetString(33776))
-                    sb = SqlStr.AppendLine(StringPool.GetString(33837) & firmaNo & StringPool.GetString(1001))
-                    sb = SqlStr.AppendLine(StringPool.GetString(33948) & firmaNo & StringPool.GetString(33977))
-                    sb = SqlStr.AppendLine(StringPool.GetString(33996))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34021))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34026))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34057))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34142))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34191))
-                    sb = SqlStr.AppendLine(StringPool.GetString(3669))
-                    sb = SqlStr.AppendLine(StringPool.GetString(3710))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34226))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34323) & firmaNo & StringPool.GetString(34392))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34485) & firmaNo & StringPool.GetString(34671))
-                    sb = SqlStr.AppendLine(StringPool.GetString(3567))
-                    sb = SqlStr.AppendLine(StringPool.GetString(3618))
-                    sb = SqlStr.AppendLine(StringPool.GetString(3753))
-                    sb = SqlStr.AppendLine(StringPool.GetString(3806))
-                    sb = SqlStr.AppendLine(StringPool.GetString(34760) & SqlVeritabani & StringPool.GetString(35206))
-                    sb = SqlStr.AppendLine(StringPool.GetString(35374))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1168))
+                    SqlStr.AppendLine(StringPool.GetString(33621) & firmaNo & StringPool.GetString(33771))
+                    SqlStr.AppendLine(StringPool.GetString(1168))
+                    SqlStr.AppendLine(StringPool.GetString(33776))
+                    SqlStr.AppendLine(StringPool.GetString(33837) & firmaNo & StringPool.GetString(1001))
+                    SqlStr.AppendLine(StringPool.GetString(33948) & firmaNo & StringPool.GetString(33977))
+                    SqlStr.AppendLine(StringPool.GetString(33996))
+                    SqlStr.AppendLine(StringPool.GetString(34021))
+                    SqlStr.AppendLine(StringPool.GetString(1168))
+                    SqlStr.AppendLine(StringPool.GetString(34026))
+                    SqlStr.AppendLine(StringPool.GetString(34057))
+                    SqlStr.AppendLine(StringPool.GetString(1168))
+                    SqlStr.AppendLine(StringPool.GetString(34142))
+                    SqlStr.AppendLine(StringPool.GetString(34191))
+                    SqlStr.AppendLine(StringPool.GetString(3669))
+                    SqlStr.AppendLine(StringPool.GetString(3710))
+                    SqlStr.AppendLine(StringPool.GetString(34226))
+                    SqlStr.AppendLine(StringPool.GetString(34323) & firmaNo & StringPool.GetString(34392))
+                    SqlStr.AppendLine(StringPool.GetString(1168))
+                    SqlStr.AppendLine(StringPool.GetString(34485) & firmaNo & StringPool.GetString(34671))
+                    SqlStr.AppendLine(StringPool.GetString(3567))
+                    SqlStr.AppendLine(StringPool.GetString(3618))
+                    SqlStr.AppendLine(StringPool.GetString(3753))
+                    SqlStr.AppendLine(StringPool.GetString(3806))
+                    SqlStr.AppendLine(StringPool.GetString(34760) & SqlVeritabani & StringPool.GetString(35206))
+                    SqlStr.AppendLine(StringPool.GetString(35374))
+                    SqlStr.AppendLine(StringPool.GetString(1168))
 
                     ' Each of the four gibVeri/mtuVar combinations appends a different statement
                     ' for the company.
                     If gibVeri And mtuVar Then
-                        sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35401))
+                        SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35401))
                     Else
                         If (Not gibVeri And mtuVar) Then
-                            sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35581))
+                            SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35581))
                         Else
                             If gibVeri And Not mtuVar Then
-                                sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35725))
+                                SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35725))
                             Else
-                                sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35857))
+                                SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35857))
                             End If
                         End If
 
@@ -182,29 +181,29 @@ Partial Public Class FrmMain
 
                     ' smtuVar has only two outcomes: both flags true, or anything else.
                     If gibVeri And smtuVar Then
-                        sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35952))
+                        SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(35952))
                     Else
-                        sb = SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(36202))
+                        SqlStr.AppendLine(StringPool.GetString(26035) & firmaNo & StringPool.GetString(36202))
                     End If
-                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
-                    sb = SqlStr.AppendLine(StringPool.GetString(36352))
-                    sb = SqlStr.AppendLine(StringPool.GetString(32633))
-                    sb = SqlStr.AppendLine(StringPool.GetString(1240))
-                    sb = SqlStr.AppendLine("")
-                    sb = SqlStr.AppendLine(StringPool.GetString(36361) & firmaNo & StringPool.GetString(36454) & firmaNo & StringPool.GetString(36483))
+                    SqlStr.AppendLine(StringPool.GetString(1240))
+                    SqlStr.AppendLine(StringPool.GetString(1240))
+                    SqlStr.AppendLine(StringPool.GetString(1240))
+                    SqlStr.AppendLine(StringPool.GetString(36352))
+                    SqlStr.AppendLine(StringPool.GetString(32633))
+                    SqlStr.AppendLine(StringPool.GetString(1240))
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine(StringPool.GetString(36361) & firmaNo & StringPool.GetString(36454) & firmaNo & StringPool.GetString(36483))
                     cmd.CommandText = SqlStr.ToString
-                    Dim reportCount As Int32 = cmd.ExecuteNonQuery
+                    cmd.ExecuteNonQuery()
 
                 ElseIf islem = "H" Then
-                    Dim sb As System.Text.StringBuilder = SqlStr.Clear
-                    sb = SqlStr.AppendLine(StringPool.GetString(961))
+                    SqlStr.Clear()
+                    SqlStr.AppendLine(StringPool.GetString(961))
                     If Not vkn = "" Then
-                        sb = SqlStr.AppendLine(StringPool.GetString(990) & Replace(vkn, "'", "''") & StringPool.GetString(1001))
+                        SqlStr.AppendLine(StringPool.GetString(990) & Replace(vkn, "'", "''") & StringPool.GetString(1001))
                     End If
-                    sb = SqlStr.AppendLine(StringPool.GetString(36506) & firmaNo & StringPool.GetString(36454) & firmaNo & StringPool.GetString(36483))
-                    sb = SqlStr.AppendLine(StringPool.GetString(36601) & firmaNo)
+                    SqlStr.AppendLine(StringPool.GetString(36506) & firmaNo & StringPool.GetString(36454) & firmaNo & StringPool.GetString(36483))
+                    SqlStr.AppendLine(StringPool.GetString(36601) & firmaNo)
                     cmd.CommandText = SqlStr.ToString
                     cmd.ExecuteNonQuery()
 
@@ -232,7 +231,6 @@ Partial Public Class FrmMain
             conn.Dispose()
             ResetCursor()
             Dim oSystemMessage As New System.Text.StringBuilder("")
-            oSystemMessage.Clear()
             oSystemMessage.AppendLine(ex.Message)
             If IsNothing(ex.InnerException) = False Then
                 oSystemMessage.AppendLine(ex.InnerException.ToString())

@@ -164,7 +164,6 @@ Partial Public Class FrmMain
 
 
             Dim errsb As StringBuilder = New StringBuilder("")
-            errsb.Clear()
 
 
             errsb.AppendLine(ex.Message)
@@ -221,14 +220,12 @@ Partial Public Class FrmMain
 
             comm.CommandText = SqlStr.ToString
 
-            Dim res As Integer = comm.ExecuteNonQuery()
-
-            Dim sbc = New SqlBulkCopy(conn)
+            comm.ExecuteNonQuery()
 
             Dim bulkcopy As New SqlBulkCopy(conn)
             bulkcopy.BulkCopyTimeout = 3600
             bulkcopy.DestinationTableName = StringPool.GetString(37114)
-            Dim acolm = bulkcopy.ColumnMappings.Add(StringPool.GetString(29870), StringPool.GetString(29870))
+            bulkcopy.ColumnMappings.Add(StringPool.GetString(29870), StringPool.GetString(29870))
             bulkcopy.WriteToServer(dtHaricler)
 
             bulkcopy.Close()
@@ -245,7 +242,6 @@ Partial Public Class FrmMain
             ResetCursor()
 
             Dim errsb As StringBuilder = New StringBuilder("")
-            errsb.Clear()
 
             errsb.AppendLine(ex.Message)
 
