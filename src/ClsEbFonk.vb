@@ -121,7 +121,7 @@ Public Class ClsEbFonk
                 InputXML.Append(wsLisansClient.E_Get_GIB_EFAT_Str("GIB_EFAT"))
                 ' The load below expects GIB_EFAT.xml to exist in OrjYedirizini after this call,
                 ' so OrjYedirizini must end with a path separator.
-                XMLOku2(InputXML, OrjYedirizini)
+                XMLYaz(InputXML, OrjYedirizini)
                 Dim xdoc As New XmlDocument
                 ' With no resolver, no external entity or DTD is fetched while the document loads.
                 xdoc.XmlResolver = Nothing
@@ -143,16 +143,16 @@ Public Class ClsEbFonk
                 ' EfaturaFirstZipDate.
                 If (ds.Rows.Count > 0) Then
                     Dim SqlConn As New SqlConnection
-                    Dim CmdRegistry As New SqlCommand
+                    Dim SqlKomut As New SqlCommand
                     ' The parts are joined with ";" only, so each stored value must already be a
                     ' complete "key=value" pair.
                     SqlConn.ConnectionString = "" & SqlBaglantiEki & "" & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
 
                     SqlConn.Open()
 
-                    CmdRegistry.Connection = SqlConn
+                    SqlKomut.Connection = SqlConn
                     ' 3600 seconds means each batch on this command may run for up to one hour.
-                    CmdRegistry.CommandTimeout = 3600
+                    SqlKomut.CommandTimeout = 3600
 
                     ' SqlStr is a shared builder. Skipping Clear would prefix the previous batch
                     ' to the new text.
@@ -165,8 +165,8 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
 
                     SqlStr.Clear()
@@ -206,8 +206,8 @@ Public Class ClsEbFonk
                     ' gives MAX = NULL, so its rows are kept.
                     SqlStr.AppendLine("DELETE FROM GIB_EFAT WHERE document_date<(SELECT MAX(document_date) FROM Ceporta g WHERE g.vkn_tckn=GIB_EFAT.vkn_tckn AND (select SUBSTRING( g.pk_alias, 0, CHARINDEX( '@', g.pk_alias ) )) <> 'urn:mail:defaultpk') ")
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
                     Dim CmdDataReader As SqlDataReader
                     ' Columns are mapped by name. document_time is not mapped, so dtGIBEFAT
@@ -266,10 +266,10 @@ Public Class ClsEbFonk
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
-                            CmdRegistry.CommandText = SqlStr.ToString
+                            SqlKomut.CommandText = SqlStr.ToString
                             ' AktifEFtRes is True only when the first column of the first row is
                             ' exactly "Evet". No row means False.
-                            CmdDataReader = CmdRegistry.ExecuteReader
+                            CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
                                 If CmdDataReader(0).ToString = "Evet" Then
                                     AktifEFtRes = True
@@ -285,8 +285,8 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
-                            CmdRegistry.CommandText = SqlStr.ToString
-                            CmdDataReader = CmdRegistry.ExecuteReader
+                            SqlKomut.CommandText = SqlStr.ToString
+                            CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
                                 ' count() never returns NULL, so Read always succeeds. The
                                 ' late-bound comparison treats any positive count as True.
@@ -302,8 +302,8 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
-                            CmdRegistry.CommandText = SqlStr.ToString
-                            CmdDataReader = CmdRegistry.ExecuteReader
+                            SqlKomut.CommandText = SqlStr.ToString
+                            CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
                                 If (CmdDataReader(0) > 0) Then
                                     GIBIDurum = True
@@ -376,16 +376,16 @@ Public Class ClsEbFonk
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
-                            CmdRegistry.CommandText = SqlStr.ToString
+                            SqlKomut.CommandText = SqlStr.ToString
                             ' The whole per-company rebuild runs as a single batch. If one company
                             ' fails, the loop is left, and later companies are not rebuilt in this
                             ' run.
-                            CmdRegistry.ExecuteNonQuery()
+                            SqlKomut.ExecuteNonQuery()
 
                         Next
 
                     End If
-                    CmdRegistry.Dispose()
+                    SqlKomut.Dispose()
                     SqlConn.Dispose()
 
 
@@ -503,14 +503,14 @@ Public Class ClsEbFonk
                 End If
 
                 Dim SqlConn As New SqlConnection
-                Dim CmdRegistry As New SqlCommand
+                Dim SqlKomut As New SqlCommand
 
                 SqlConn.ConnectionString = "" & SqlBaglantiEki & "" & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
 
                 SqlConn.Open()
 
-                CmdRegistry.Connection = SqlConn
-                CmdRegistry.CommandTimeout = 3600
+                SqlKomut.Connection = SqlConn
+                SqlKomut.CommandTimeout = 3600
 
                 ' Both list files must exist, or every table load and rebuild below is skipped.
                 If System.IO.File.Exists(ZipPath) And System.IO.File.Exists(ListPath) Then
@@ -591,8 +591,8 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
 
                     SqlStr.Clear()
@@ -745,8 +745,8 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
 
                     Dim dTabl As New DataSet
@@ -796,20 +796,20 @@ Public Class ClsEbFonk
                             For Each Satir As Object In dTabl.Tables("").Rows
                                 ' Parameters are cleared on every row so the same names are not
                                 ' added twice to the reused command.
-                                CmdRegistry.Parameters.Clear()
+                                SqlKomut.Parameters.Clear()
                                 ' CInt throws on a non-numeric value, which exits the row loop
                                 ' through the inner handler.
-                                CmdRegistry.Parameters.AddWithValue("", CInt(Satir("")))
+                                SqlKomut.Parameters.AddWithValue("", CInt(Satir("")))
                                 If Not IsDBNull(Satir("")) Then
-                                    CmdRegistry.Parameters.AddWithValue("", Satir("").ToString)
+                                    SqlKomut.Parameters.AddWithValue("", Satir("").ToString)
                                     If Not IsDBNull(Satir("")) Then
                                         ' CDate parses strings with the current culture.
-                                        CmdRegistry.Parameters.AddWithValue("", CDate(Satir("")))
+                                        SqlKomut.Parameters.AddWithValue("", CDate(Satir("")))
                                         If IsDBNull(Satir("")) Then
                                             SqlStr.Clear()
                                             SqlStr.AppendLine("")
-                                            CmdRegistry.CommandText = SqlStr.ToString
-                                            CmdRegistry.ExecuteNonQuery()
+                                            SqlKomut.CommandText = SqlStr.ToString
+                                            SqlKomut.ExecuteNonQuery()
                                         End If
                                     End If
                                 End If
@@ -856,17 +856,17 @@ Public Class ClsEbFonk
                     Catch ex As Exception
                         Try
                             For Each Satir As Object In dTabl.Tables("").Rows
-                                CmdRegistry.Parameters.Clear()
-                                CmdRegistry.Parameters.AddWithValue("", CInt(Satir("")))
+                                SqlKomut.Parameters.Clear()
+                                SqlKomut.Parameters.AddWithValue("", CInt(Satir("")))
                                 If Not IsDBNull(Satir("")) Then
-                                    CmdRegistry.Parameters.AddWithValue("", Satir("").ToString)
+                                    SqlKomut.Parameters.AddWithValue("", Satir("").ToString)
                                     If Not IsDBNull(Satir("")) Then
-                                        CmdRegistry.Parameters.AddWithValue("", CDate(Satir("")))
+                                        SqlKomut.Parameters.AddWithValue("", CDate(Satir("")))
                                         If IsDBNull(Satir("")) Then
                                             SqlStr.Clear()
                                             SqlStr.AppendLine("")
-                                            CmdRegistry.CommandText = SqlStr.ToString
-                                            CmdRegistry.ExecuteNonQuery()
+                                            SqlKomut.CommandText = SqlStr.ToString
+                                            SqlKomut.ExecuteNonQuery()
                                         End If
                                     End If
                                 End If
@@ -881,28 +881,14 @@ Public Class ClsEbFonk
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
-
-                    SqlStr.Clear()
-                    SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
@@ -915,8 +901,8 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
@@ -925,8 +911,22 @@ Public Class ClsEbFonk
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
-                    CmdRegistry.CommandText = SqlStr.ToString
-                    CmdRegistry.ExecuteNonQuery()
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
+
+                    SqlStr.Clear()
+                    SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlStr.AppendLine("")
+                    SqlKomut.CommandText = SqlStr.ToString
+                    SqlKomut.ExecuteNonQuery()
 
                     ' The same per-company rebuild as in the licence-service branch. The counts
                     ' are read before the DELETE in each batch.
@@ -955,8 +955,8 @@ Public Class ClsEbFonk
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
-                            CmdRegistry.CommandText = SqlStr.ToString
-                            CmdDataReader = CmdRegistry.ExecuteReader
+                            SqlKomut.CommandText = SqlStr.ToString
+                            CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
                                 If CmdDataReader(0).ToString = "Evet" Then
                                     AktifEFtRes = True
@@ -970,8 +970,8 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
-                            CmdRegistry.CommandText = SqlStr.ToString
-                            CmdDataReader = CmdRegistry.ExecuteReader
+                            SqlKomut.CommandText = SqlStr.ToString
+                            CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
                                 If (CmdDataReader(0) > 0) Then
                                     GIBDurum = True
@@ -985,8 +985,8 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
-                            CmdRegistry.CommandText = SqlStr.ToString
-                            CmdDataReader = CmdRegistry.ExecuteReader
+                            SqlKomut.CommandText = SqlStr.ToString
+                            CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
                                 If (CmdDataReader(0) > 0) Then
                                     GIBIDurum = True
@@ -1054,13 +1054,13 @@ Public Class ClsEbFonk
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
-                            CmdRegistry.CommandText = SqlStr.ToString
-                            CmdRegistry.ExecuteNonQuery()
+                            SqlKomut.CommandText = SqlStr.ToString
+                            SqlKomut.ExecuteNonQuery()
                         Next
                     End If
                 End If
                 ' This cleanup is reached only when every step above succeeded.
-                CmdRegistry.Dispose()
+                SqlKomut.Dispose()
                 SqlConn.Dispose()
                 StrStream.Dispose()
 

@@ -87,17 +87,17 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub BtGuncelle_Click(sender As Object, e As EventArgs) Handles BtGuncelle.Click
-        Dim thread1 As New Thread(AddressOf thread4)
+        Dim thread1 As New Thread(AddressOf ProgramGuncelleIsThread)
         thread1.SetApartmentState(ApartmentState.STA)
         thread1.Start()
 
 
     End Sub
 
-    Private Sub thread4()
+    Private Sub ProgramGuncelleIsThread()
         ' The program files this run moved aside; a failed download puts them back.
         Dim tasinan As New List(Of String)
-        Dim komut As New Net.WebClient
+        Dim istemci As New Net.WebClient
         Try
 
             ShowWaitCursor(Nothing)
@@ -137,10 +137,10 @@ Partial Public Class FrmMain
             End If
 
             For i As Integer = 0 To 3
-                komut.DownloadFile(srvAdres & exeler(i) & StringPool.GetString(37049), UygulamaYolu & exeler(i))
+                istemci.DownloadFile(srvAdres & exeler(i) & StringPool.GetString(37049), UygulamaYolu & exeler(i))
 
             Next
-            komut.Dispose()
+            istemci.Dispose()
             tasinan.Clear()
 
 
@@ -150,7 +150,7 @@ Partial Public Class FrmMain
 
 
         Catch ex As Exception
-            komut.Dispose()
+            istemci.Dispose()
             ' A failed restore is ignored so the user still sees the error that stopped the update.
             Try
                 For Each exe As String In tasinan

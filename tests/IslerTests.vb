@@ -83,7 +83,7 @@ Public Class IslerTests
         Using f As New FrmMain
             f.Show()
             ' No update server answers here, so the first download fails.
-            Assert.Contains("Zaman: ", YeniLog(Sub() Cagir(f, "thread4")))
+            Assert.Contains("Zaman: ", YeniLog(Sub() Cagir(f, "ProgramGuncelleIsThread")))
         End Using
         For Each exe As String In exeler
             Assert.Equal("eski " & exe, File.ReadAllText(UygulamaYolu & exe))

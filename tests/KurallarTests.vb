@@ -31,7 +31,7 @@ Public Class KurallarTests
     <Fact>
     Public Sub ListeDosyasi_dtGIBEFATaOkunur()
         Dim klasor As String = Path.GetTempPath()
-        XMLOku2(New StringBuilder("<NewDataSet><dtGIBEFAT><VKN_TCKN>1234567890</VKN_TCKN><pk_alias>urn:mail:pk</pk_alias></dtGIBEFAT></NewDataSet>"), klasor)
+        XMLYaz(New StringBuilder("<NewDataSet><dtGIBEFAT><VKN_TCKN>1234567890</VKN_TCKN><pk_alias>urn:mail:pk</pk_alias></dtGIBEFAT></NewDataSet>"), klasor)
         ' Read as ClsEbFonk.E_MukullefYenile reads it.
         Dim tablo As New dsEB.dtGIBEFATDataTable
         Dim belge As New XmlDocument With {.XmlResolver = Nothing}

@@ -199,7 +199,7 @@ Module AppUtilities
     ''' <summary>
     ''' Writes the taxpayer list text that the licence service sent to GIB_EFAT.xml in the folder.
     ''' </summary>
-    Public Sub XMLOku2(ByVal liste As StringBuilder, ByVal klasor As String)
+    Public Sub XMLYaz(ByVal liste As StringBuilder, ByVal klasor As String)
         File.WriteAllText(klasor & "GIB_EFAT.xml", liste.ToString, Encoding.UTF8)
     End Sub
     ''' <summary>
