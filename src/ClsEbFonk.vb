@@ -36,7 +36,7 @@ Public Class ClsEbFonk
         End Try
     End Sub
     ''' <summary>
-    ''' Runs one refresh. It takes one of two sources: the licence service when setting "1008" is
+    ''' Runs one refresh. It takes one of two sources: the licence service when setting PenAz is
     ''' "Evet", otherwise the provider postbox. It then loads the data into SQL Server, rebuilds the
     ''' per-company tables and starts ServisAc.exe if the helper service is running. Any exception
     ''' that escapes is logged and ends the run.
@@ -110,7 +110,7 @@ Public Class ClsEbFonk
             Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
             GIBEFATBak()
 
-            If (Ayar.Oku("1008") = "Evet") Then
+            If (Ayar.Oku(PenAz) = "Evet") Then
 
 
                 ' Licence-service branch. It fetches the list as an XML string and loads it into
@@ -398,11 +398,11 @@ Public Class ClsEbFonk
             Else
 
 
-                ' Provider branch. The endpoint address comes from setting "1036" and the user
-                ' from "1035". The stored "1037" value passes through EbStrSifre before it is
+                ' Provider branch. The endpoint address comes from setting Pdis and the user
+                ' from PwsUser. The stored PwsPass value passes through DecodeChars before it is
                 ' sent.
-                Dim postbox As New evveBex.PostBoxServiceClient("", Ayar.Oku("1036"))
-                Dim GiriS As New evveBex.LoginType With {.appStr = "APP_STR_PLACEHOLDER", .source = "SOURCE_PLACEHOLDER", .version = "", .userName = Ayar.Oku("1035"), .passWord = DecodeChars((Ayar.Oku("1037")))}
+                Dim postbox As New evveBex.PostBoxServiceClient("", Ayar.Oku(Pdis))
+                Dim GiriS As New evveBex.LoginType With {.appStr = "APP_STR_PLACEHOLDER", .source = "SOURCE_PLACEHOLDER", .version = "", .userName = Ayar.Oku(PwsUser), .passWord = DecodeChars(Ayar.Oku(PwsPass))}
                 Dim SDT As New evveBex.DocumentType
                 Dim zipRes As evveBex.base64BinaryData
                 Dim ArrayZipRes As Byte()

@@ -68,11 +68,11 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub NduSaat_Click(sender As Object, e As EventArgs) Handles NduSaat.Click
-        Ayar.Yaz(StringPool.GetString(547), NduSaat.Value.ToString)
+        Ayar.Yaz(Psure, NduSaat.Value.ToString)
         YenilemeZamanlayici.Interval = 3600000 * Val(NduSaat.Value)
 
         If dtTemp And LbDurum.Text = StringPool.GetString(30560) Then
-            Ayar.Yaz(StringPool.GetString(534), Now.AddHours(Val(Ayar.Oku(StringPool.GetString(547)))).ToString(StringPool.GetString(552)))
+            Ayar.Yaz(Psaat, Now.AddHours(Val(Ayar.Oku(Psure))).ToString(StringPool.GetString(552)))
 
         End If
 

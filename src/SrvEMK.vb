@@ -10,7 +10,7 @@ Public Class SrvEMK
     ''' </summary>
     Protected Overrides Sub OnStart(ByVal args() As String)
         Try
-            Dim Suresi As Integer = CInt(Val(A.ModGenel.Ayar.Oku(A.StringPool.GetString(547))))
+            Dim Suresi As Integer = CInt(Val(A.ModGenel.Ayar.Oku(A.ModGenel.Psure)))
             ' Düzenli zaman aralığında Mükellef Listesini yenileyecek servis
             A.ModGenel.YenilemeZamanlayici = New Timers.Timer
             ' The setting is in hours and Interval is in milliseconds, so 2 hours gives 7,200,000.
@@ -22,7 +22,7 @@ Public Class SrvEMK
             AddHandler A.ModGenel.YenilemeZamanlayici.Elapsed, AddressOf ClsEbFonk.E_MukullefYenile
             A.ModGenel.YenilemeZamanlayici.Enabled = True
             ' Dosyaya son çalışma zamanını yaz        
-            A.ModGenel.Ayar.Yaz(A.StringPool.GetString(534), Now.AddHours(Suresi).ToString(A.StringPool.GetString(552)))
+            A.ModGenel.Ayar.Yaz(A.ModGenel.Psaat, Now.AddHours(Suresi).ToString(A.StringPool.GetString(552)))
         Catch ex As Exception
             ClsEbFonk.HataLog(ex.Message)
         End Try
@@ -34,7 +34,7 @@ Public Class SrvEMK
             ' if OnStart failed.
             A.ModGenel.YenilemeZamanlayici.Enabled = False
             ' Dosyaya son çalışma zamanını yaz        
-            A.ModGenel.Ayar.Yaz(A.StringPool.GetString(534), "")
+            A.ModGenel.Ayar.Yaz(A.ModGenel.Psaat, "")
         Catch ex As Exception
             ClsEbFonk.HataLog(ex.Message)
         End Try
