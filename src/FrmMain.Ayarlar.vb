@@ -149,8 +149,8 @@ Partial Public Class FrmMain
         LbLstRun.Text = "Son Gönderim : " & Ayar.Oku(PBaslama)
         LbNxtRun.Text = "Gönderim Saati : " & Ayar.Oku(Psaat)
         Try
-            ' Service start and remove stay disabled when c holds a double backslash or names a
-            ' network drive.
+            ' Service start and remove stay disabled when UygulamaYolu holds a double backslash or
+            ' names a network drive.
             If UygulamaYolu.Contains("\\") Then
                 btSrvIslem.Enabled = False
                 BtServisiKaldir.Enabled = False

@@ -33,7 +33,7 @@ Partial Public Class FrmMain
                     ' expired, but without showing the message.
                     Kilitli = True
                 End Try
-                ' TrialExpired is global and nothing in this method resets it. Once set, every
+                ' Kilitli is global and nothing in this method resets it. Once set, every
                 ' later click returns here without touching the database.
                 If Kilitli Then
                     ResetCursor()
@@ -215,7 +215,7 @@ Partial Public Class FrmMain
                 LoadCariData(vkn, firmaNo)
                 FrmHC.lbFrmVt.Text = vkn
                 FrmHC.lbFrmNr.Text = firmaNo
-                ' ShowDialog is modal, so the progress display is closed only after the dialog is
+                ' ShowDialog is modal, so the wait cursor is reset only after the dialog is
                 ' dismissed.
                 FrmHC.ShowDialog(Me)
 
@@ -225,7 +225,7 @@ Partial Public Class FrmMain
             conn.Dispose()
 
         Catch ex As Exception
-            ' Every failure closes the progress display, including database errors and cast errors
+            ' Every failure resets the wait cursor, including database errors and cast errors
             ' from the row's cells.
             cmd.Dispose()
             conn.Dispose()

@@ -1,7 +1,7 @@
 Imports System.Linq
 
 ''' <summary>
-''' One test a job, through the program's own forms, service and refresh as the program joins them.
+''' The program's jobs, each run through its own forms, service and refresh as the program joins them.
 ''' The settings file cannot be read or written here (its names are hidden strings), so each job
 ''' shows the path it takes then; errors go to the log, as they do outside the window.
 ''' </summary>
