@@ -146,7 +146,7 @@ Public Class ClsEbFonk
                     Dim SqlKomut As New SqlCommand
                     ' The parts are joined with ";" only, so each stored value must already be a
                     ' complete "key=value" pair.
-                    SqlConn.ConnectionString = "" & SqlBaglantiEki & "" & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
+                    SqlConn.ConnectionString = SqlBaglantiEki & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
 
                     SqlConn.Open()
 
@@ -159,7 +159,7 @@ Public Class ClsEbFonk
                     SqlStr.Clear()
                     ' Rows for this company id (EbFid) are removed before the reload.
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & SqlSunucu & "")
+                    SqlStr.AppendLine(SqlSunucu)
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
@@ -171,7 +171,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & SqlSunucu & "")
+                    SqlStr.AppendLine(SqlSunucu)
                     ' GIB_EFAT is emptied and refilled from GIB_EFAT_TEMP in the same batch. These
                     ' statements run without a transaction, so if a later statement fails, the
                     ' earlier ones stay committed.
@@ -254,11 +254,11 @@ Public Class ClsEbFonk
                             ' alias gives GIB_EFAT_012.
                             SC_alias = Regex.Replace(AlSC(1), "\W", "")
                             If SC_alias <> "" Then
-                                SC_alias = "_" & SC_alias & ""
+                                SC_alias = "_" & SC_alias
                             End If
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("SELECT * FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("SELECT * FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -284,7 +284,7 @@ Public Class ClsEbFonk
                             CmdDataReader.Close()
 
                             SqlStr.Clear()
-                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlKomut.CommandText = SqlStr.ToString
                             CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
@@ -301,7 +301,7 @@ Public Class ClsEbFonk
                             CmdDataReader.Close()
 
                             SqlStr.Clear()
-                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlKomut.CommandText = SqlStr.ToString
                             CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
@@ -317,7 +317,7 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("" & SqlSunucu & "")
+                            SqlStr.AppendLine(SqlSunucu)
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -333,7 +333,7 @@ Public Class ClsEbFonk
                             ' The row counts above are taken before this DELETE, so the INSERT
                             ' chosen below depends on whether the table held rows before the
                             ' rebuild.
-                            SqlStr.AppendLine("DELETE FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("DELETE FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -350,11 +350,11 @@ Public Class ClsEbFonk
                             If AktifEFtRes And GIBDurum And GIBIDurum Then
                                 SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & " SELECT * FROM GIB_EFAT_TEMP ")
                             ElseIf Not AktifEFtRes And GIBDurum Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             ElseIf AktifEFtRes And Not GIBDurum And GIBIDurum Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             Else
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -362,17 +362,17 @@ Public Class ClsEbFonk
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             If AktifEFtRes Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             Else
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             If AktifEFtRes Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             Else
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -505,7 +505,7 @@ Public Class ClsEbFonk
                 Dim SqlConn As New SqlConnection
                 Dim SqlKomut As New SqlCommand
 
-                SqlConn.ConnectionString = "" & SqlBaglantiEki & "" & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
+                SqlConn.ConnectionString = SqlBaglantiEki & SqlSunucu & ";" & SqlVeritabani & ";" & SqlKullanici & ";" & SqlSifre & ";"
 
                 SqlConn.Open()
 
@@ -525,7 +525,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & SqlSunucu & "")
+                    SqlStr.AppendLine(SqlSunucu)
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
                     SqlStr.AppendLine("")
@@ -597,7 +597,7 @@ Public Class ClsEbFonk
 
                     SqlStr.Clear()
                     SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                    SqlStr.AppendLine("" & SqlSunucu & "")
+                    SqlStr.AppendLine(SqlSunucu)
                     ' The same GIB_EFAT rebuild and Ceporta pruning as in the licence-service
                     ' branch.
                     SqlStr.AppendLine("DELETE FROM GIB_EFAT")
@@ -943,11 +943,11 @@ Public Class ClsEbFonk
                             SC_Sayisi = Format(Val(AlSC(0)), "000")
                             SC_alias = Regex.Replace(AlSC(1), "\W", "")
                             If SC_alias <> "" Then
-                                SC_alias = "_" & SC_alias & ""
+                                SC_alias = "_" & SC_alias
                             End If
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("SELECT * FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("SELECT * FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -969,7 +969,7 @@ Public Class ClsEbFonk
                             CmdDataReader.Close()
 
                             SqlStr.Clear()
-                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlKomut.CommandText = SqlStr.ToString
                             CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
@@ -984,7 +984,7 @@ Public Class ClsEbFonk
                             CmdDataReader.Close()
 
                             SqlStr.Clear()
-                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("select count(VKN_TCKN) from GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlKomut.CommandText = SqlStr.ToString
                             CmdDataReader = SqlKomut.ExecuteReader
                             If CmdDataReader.Read Then
@@ -1000,7 +1000,7 @@ Public Class ClsEbFonk
 
                             SqlStr.Clear()
                             SqlStr.AppendLine("DELETE FROM dtGIBEFAT WHERE FID=" & EbFid)
-                            SqlStr.AppendLine("" & SqlSunucu & "")
+                            SqlStr.AppendLine(SqlSunucu)
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -1013,7 +1013,7 @@ Public Class ClsEbFonk
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
-                            SqlStr.AppendLine("DELETE FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                            SqlStr.AppendLine("DELETE FROM GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -1028,11 +1028,11 @@ Public Class ClsEbFonk
                             If AktifEFtRes And GIBDurum And GIBIDurum Then
                                 SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & " SELECT * FROM GIB_EFAT_TEMP ")
                             ElseIf Not AktifEFtRes And GIBDurum Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             ElseIf AktifEFtRes And Not GIBDurum And GIBIDurum Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             Else
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
@@ -1040,17 +1040,17 @@ Public Class ClsEbFonk
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             If AktifEFtRes Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             Else
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")
                             If AktifEFtRes Then
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             Else
-                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi & "")
+                                SqlStr.AppendLine("INSERT INTO GIB_EFAT" & SC_alias & "_" & SC_Sayisi)
                             End If
                             SqlStr.AppendLine("")
                             SqlStr.AppendLine("")

@@ -120,7 +120,7 @@ Module AppUtilities
     Public Sub LoadCariData(ByVal EBMukellefKodu As String, ByVal Hangimukellef As String)
         Dim Sql As New SqlConnection
         Dim Komut As New SqlCommand
-        Sql.ConnectionString = "Server=" & SqlSunucu & ";Persist Security Info=True;Database=" & SqlVeritabani & ";User Id=" & SqlKullanici & ";Password=" & SqlSifre & ";connection timeout=120;Current Language=Turkish(Turkey)" & SqlBaglantiEki & ""
+        Sql.ConnectionString = "Server=" & SqlSunucu & ";Persist Security Info=True;Database=" & SqlVeritabani & ";User Id=" & SqlKullanici & ";Password=" & SqlSifre & ";connection timeout=120;Current Language=Turkish(Turkey)" & SqlBaglantiEki
 
         Sql.Open()
 
@@ -140,7 +140,7 @@ Module AppUtilities
         SqlStr.AppendLine(" where Kod<>''" & " ")
         SqlStr.AppendLine(" AND TUR='M'" & " ")
 
-        SqlStr.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef)
 
         SqlStr.AppendLine(" union all")
         SqlStr.AppendLine(" Select *,2 as tableresult ")
@@ -149,7 +149,7 @@ Module AppUtilities
         SqlStr.AppendLine(" from HCARI" & " ")
         SqlStr.AppendLine(" where Kod<>''" & " ")
         SqlStr.AppendLine(" AND TUR='M'" & " ")
-        SqlStr.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef)
 
         SqlStr.AppendLine(" union all")
         SqlStr.AppendLine(" Select *,3 as tableresult ")
@@ -159,7 +159,7 @@ Module AppUtilities
         SqlStr.AppendLine(" where Kod<>''" & " ")
         SqlStr.AppendLine(" AND TUR='M'" & " ")
 
-        SqlStr.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef)
 
         SqlStr.AppendLine(" union all")
         SqlStr.AppendLine(" Select *,4 as tableresult ")
@@ -168,7 +168,7 @@ Module AppUtilities
         SqlStr.AppendLine(" from HCARI" & " ")
         SqlStr.AppendLine(" where Kod<>''" & " ")
         SqlStr.AppendLine(" AND TUR='M'" & " ")
-        SqlStr.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef)
 
         SqlStr.AppendLine(" Union All")
         SqlStr.AppendLine(" Select *,5 as tableresult ")
@@ -180,7 +180,7 @@ Module AppUtilities
         SqlStr.AppendLine(" Where KOD<>''")
         SqlStr.AppendLine(" AND TUR='M'")
 
-        SqlStr.AppendLine(" " & Hangimukellef & "")
+        SqlStr.AppendLine(" " & Hangimukellef)
 
 
         SqlStr.AppendLine(") as alt")
