@@ -9,7 +9,6 @@ Partial Public Class FrmMain
 
     Dim t As Thread
 
-    Dim dtFL As dsEB.dtFirmaLstDataTable
     Dim KurmaYetki As Boolean
 
     Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -13,8 +13,6 @@ Partial Public Class FrmMain
 
     Private dtTemp As Boolean
 
-    Private dtAlternatif As dsEB.dtHariclerDataTable
-
 
     ''' <summary>
     ''' Fills the company list from SQL Server, marks EN_AZ on the companies of the saved list and

@@ -256,7 +256,6 @@ Module AppUtilities
             End Using
         Catch ex As Exception
             Dim strBuilder As New StringBuilder("")
-            strBuilder.Clear()
             strBuilder.AppendLine(ex.Message)
 
             If Not IsNothing(ex.InnerException) Then
